@@ -170,6 +170,30 @@ Public Class ClassPptSet
 
 
     Private liWebType As SlideExporter.SaveType
+
+    ''' <summary>
+    ''' Starts with the values that ReadSettings falls back to, so that the first SaveSettings writes
+    ''' them.
+    ''' </summary>
+    Public Sub New()
+        bOpenFile = True
+        liTxtType = SlideExporter.SaveType.Type_Txt
+        liWordType = SlideExporter.SaveType.Type_Doc_Wordonly
+        bWordPic = True
+        liFontTitle = New ClassFont("宋体", 10, True)
+        liFontsubTitle = New ClassFont("宋体", 10, True)
+        liFontBody = New ClassFont("宋体", 10, False)
+        bfontcolor = True
+        liPicType = SlideExporter.SaveType.Type_Jpg_All
+        liCombintype = SlideExporter.PicCombinSet.ThreeByTwo
+        liPicWidth = 1024
+        liPicHeight = 768
+        bPicPagecount = True
+        bPicBorder = True
+        iPicSpace = 20
+        iPicMargin = 20
+        liWebType = SlideExporter.SaveType.Type_Html
+    End Sub
     Public Property WebType() As SlideExporter.SaveType
         Get
             WebType = liWebType
@@ -286,12 +310,12 @@ Public Class ClassPptSet
             Try
                 Select Case SystemTools.GetSystemDefaultLCID()
                     Case 2052
-                        lanStr = "简体中文"
+                        lanStr = "chinese"
                     Case Else
-                        lanStr = "引擎不能识别这种语言"
+                        lanStr = "english"
                 End Select
             Catch ex As Exception
-                lanStr = "引擎不能识别这种语言"
+                lanStr = "english"
             End Try
 
             SaveSettings()
@@ -309,23 +333,23 @@ Public Class ClassPptSet
         End If
 
 
-        ' Only an exact match keeps Simplified Chinese. Any other stored language becomes the
-        ' unrecognised-language text.
-        If readini.ReadIniValue("doc", "Language", strpath) = "简体中文" Then
-            lanStr = "简体中文"
+        ' Options stores "english" or "chinese": only an exact "english" stays English, and any
+        ' other stored language becomes "chinese".
+        If readini.ReadIniValue("doc", "Language", strpath) = "english" Then
+            lanStr = "english"
         Else
-            lanStr = "引擎不能识别这种语言"
+            lanStr = "chinese"
         End If
 
         ' TxtType is never saved, so every read resets it to Type_Txt.
         liTxtType = SlideExporter.SaveType.Type_Txt
 
-        ' WordType is read from the textype key, and SaveSettings always writes 1 there. Only the
-        ' strings 0, 1 and 2 are accepted, and any other value, including an empty one, falls back
-        ' to Type_Doc_Wordonly.
-        bl = readini.ReadIniValue("doc", "textype", strpath)
+        ' WordType is read from the Worktype key that SaveSettings writes. Only the strings 1, 2 and 3
+        ' (the three Type_Doc values) are accepted, and any other value, including an empty one,
+        ' falls back to Type_Doc_Wordonly.
+        bl = readini.ReadIniValue("doc", "Worktype", strpath)
         Select Case bl
-            Case "0", "1", "2"
+            Case "1", "2", "3"
                 liWordType = CType(bl, SlideExporter.SaveType)
             Case Else
                 liWordType = SlideExporter.SaveType.Type_Doc_Wordonly
@@ -414,8 +438,8 @@ Public Class ClassPptSet
         Select Case bl
             ' Option Strict Off lets SaveSettings write enums in their numeric form, so they are
             ' matched here against CType(enum, String), which is also numeric. Only Type_Jpg_All
-            ' and Type_Png_Checked are accepted; anything else becomes Type_Jpg_All.
-            Case CType(SlideExporter.SaveType.Type_Jpg_All, String), CType(SlideExporter.SaveType.Type_Png_Checked, String)
+            ' and Type_Jpg_Combin are accepted; anything else becomes Type_Jpg_All.
+            Case CType(SlideExporter.SaveType.Type_Jpg_All, String), CType(SlideExporter.SaveType.Type_Jpg_Combin, String)
                 liPicType = CType(bl, SlideExporter.SaveType)
             Case Else
                 liPicType = SlideExporter.SaveType.Type_Jpg_All
@@ -423,10 +447,10 @@ Public Class ClassPptSet
         ' Only the five listed layouts are kept, and anything else becomes ThreeByTwo.
         bl = readini.ReadIniValue("image", "Combintype", strpath)
         Select Case bl
-            Case CType(SlideExporter.PicCombinSet.Type_style, String), _
-                CType(SlideExporter.PicCombinSet.Type_21, String), _
-                CType(SlideExporter.PicCombinSet.Type_22, String), _
-                CType(SlideExporter.PicCombinSet.Type_31, String), _
+            Case CType(SlideExporter.PicCombinSet.TwoByTwo, String), _
+                CType(SlideExporter.PicCombinSet.TwoByThree, String), _
+                CType(SlideExporter.PicCombinSet.ThreeByThree, String), _
+                CType(SlideExporter.PicCombinSet.FourByThree, String), _
                 CType(SlideExporter.PicCombinSet.ThreeByTwo, String)
                 liCombintype = CType(bl, SlideExporter.PicCombinSet)
             Case Else
@@ -493,10 +517,11 @@ Public Class ClassPptSet
             iPicMargin = 20
         End Try
 
-        ' Only the strings 0, 1 and 2 are accepted, and anything else becomes Type_Html.
+        ' Only the strings 6, 7 and 8 (Type_Html, Type_Mht, Type_Html2) are accepted, and anything
+        ' else becomes Type_Html.
         bl = readini.ReadIniValue("image", "WebType", strpath)
         Select Case bl
-            Case "0", "1", "2"
+            Case "6", "7", "8"
                 liWebType = CType(bl, SlideExporter.SaveType)
             Case Else
                 liWebType = SlideExporter.SaveType.Type_Html

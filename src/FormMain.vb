@@ -67,14 +67,14 @@ Public Class FormMain
             End If
             '文件是否存在
             Dim bnExist As Boolean = False
-            ' StoredText must contain "|@"; if it does not, IndexOf returns -1 and Substring
-            ' throws ArgumentOutOfRangeException. Only the text before the first "|@" is passed.
-            bnExist = SystemTools.IsProcessRunning(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("|@")))
+            ' As in FormStart, the program file name is cut before its first dot, so "APP.EXE" is
+            ' checked as "APP".
+            bnExist = SystemTools.IsProcessRunning(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c)))
             If bnExist Then
                 If MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "OverwriteText", "文件已存在确定覆盖原始文件吗？"), SystemTools.GetLocalizedString(SystemTools.Message, "WarningTitle", "警告"), MessageBoxButtons.YesNo, MessageBoxIcon.Error) <> Windows.Forms.DialogResult.Yes Then
                     Exit Sub
                 Else
-                    If Not SystemTools.KillProcesses(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("|@"))) Then
+                    If Not SystemTools.KillProcesses(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c))) Then
                         MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "DeleteFailedText", "删除原始文件失败 - -！。请关闭其它使用过该文件的应用程序（如：安卓手机连接电脑、1TDownV1程序、...）"), SystemTools.GetLocalizedString(SystemTools.Message, "FileExistsTitle", "文件已存在"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
                     End If
@@ -94,13 +94,13 @@ Public Class FormMain
                         Exit Sub
                     End If
                     Dim bnExist2 As Boolean = False
-                    ' WordStoredText has the same rule: it needs a "|@" or Substring throws.
-                    bnExist2 = SystemTools.IsProcessRunning(SystemTools.WordStoredText.Substring(0, SystemTools.WordStoredText.IndexOf("|@")))
+                    ' The Word program file name is cut the same way.
+                    bnExist2 = SystemTools.IsProcessRunning(SystemTools.AppWordFilename.Substring(0, SystemTools.AppWordFilename.IndexOf("."c)))
                     If bnExist2 Then
                         If MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "OverwriteText", "文件已存在确定覆盖原始文件吗？"), SystemTools.GetLocalizedString(SystemTools.Message, "WarningTitle", "警告"), MessageBoxButtons.YesNo, MessageBoxIcon.Error) <> Windows.Forms.DialogResult.Yes Then
                             Exit Sub
                         Else
-                            If Not SystemTools.KillProcesses(SystemTools.WordStoredText.Substring(0, SystemTools.WordStoredText.IndexOf("|@"))) Then
+                            If Not SystemTools.KillProcesses(SystemTools.AppWordFilename.Substring(0, SystemTools.AppWordFilename.IndexOf("."c))) Then
                                 MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "DeleteFailedText", "删除原始文件失败 - -！。请关闭其它使用过该文件的应用程序（如：安卓手机连接电脑、1TDownV1程序、...）"), SystemTools.GetLocalizedString(SystemTools.Message, "FileExistsTitle", "文件已存在"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                                 Exit Sub
                             End If
@@ -387,7 +387,7 @@ Public Class FormMain
 
 #Region "关于"
     Private Sub btnAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAbout.Click
-        FormAbout.ShowDialog()
+        AboutBox.ShowDialog()
     End Sub
 #End Region
 

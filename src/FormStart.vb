@@ -131,7 +131,7 @@ Public Class FormStart
                 Me.btnExit.Visible = True
             Else
                 ' ShowDialog is modal, so this form is hidden only after FormInfo closes.
-                My.Forms.FormInfo.ShowDialog()
+                My.Forms.FormMain.ShowDialog()
                 Me.Visible = False
             End If
         End If
@@ -283,7 +283,7 @@ Public Class FormStart
             SystemTools.KillProcesses(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c)))
         End If
 
-        My.Forms.FormInfo.Show()
+        My.Forms.FormMain.Show()
         ' The form is hidden, not closed, so this form object stays alive while FormInfo is shown.
         Me.Visible = False
 

@@ -106,6 +106,28 @@ Public Class SlideExporter
     ''' </summary>
     Public Event ChageInfo As ChageInfoEventHandler '事件定义
 
+    ''' <summary>
+    ''' One conversion of sourceFile into destFile (a folder for the picture types) as saveKind,
+    ''' with the options that the conversions read taken from settings.
+    ''' </summary>
+    Public Sub New(ByVal sourceFile As String, ByVal saveKind As SaveType, ByVal destFile As String, ByVal settings As ClassPptSet)
+        FileName = sourceFile
+        SaveLeiXing = saveKind
+        newFileName = destFile
+        isInShot = settings.wordPic
+        oFontInfo_Title = settings.fontTitle
+        oFontInfo_SubTitle = settings.fontsubTitle
+        oFontInfo_Others = settings.fontBody
+        isGetColor = settings.fontcolor
+        oPicCom = settings.Combintype
+        PageSizeX = settings.PicWidth
+        PageSizeY = settings.PicHeight
+        isShowPageNumber = settings.picPagecount
+        isShowBlack = settings.picBorder
+        PicSpaceX = settings.picSpaceSize
+        PicSpaceY = settings.picMargin
+    End Sub
+
     '开始转换
     Public Sub RunChange()
 
@@ -510,7 +532,7 @@ Public Class SlideExporter
                                                             Dim oColorFormat As Microsoft.Office.Interop.PowerPoint.ColorFormat
                                                             oFont = tShape.TextFrame.TextRange.Font
                                                             oColorFormat = oFont.Color
-                                                            Dim CsColor As System.Drawing.Color = System.Drawing.Color.FromArgb(oColorFormat.RGB)
+                                                            Dim CsColor As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(oColorFormat.RGB)
                                                             oDocument.Paragraphs.Item(CurrentP).Range.Font.Color = RGB(CsColor.R, CsColor.G, CsColor.B)
                                                         End If
                                                     End If
@@ -672,7 +694,7 @@ Public Class SlideExporter
                                                         Dim oColorFormat As Microsoft.Office.Interop.PowerPoint.ColorFormat
                                                         oFont = tShape.TextFrame.TextRange.Font
                                                         oColorFormat = oFont.Color
-                                                        Dim CsColor As System.Drawing.Color = System.Drawing.Color.FromArgb(oColorFormat.RGB)
+                                                        Dim CsColor As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(oColorFormat.RGB)
                                                         oDocument.Paragraphs.Item(CurrentP).Range.Font.Color = RGB(CsColor.R, CsColor.G, CsColor.B)
                                                     End If
                                                 End If
@@ -741,7 +763,7 @@ Public Class SlideExporter
                                                         Dim oColorFormat As Microsoft.Office.Interop.PowerPoint.ColorFormat
                                                         oFont = tShape.TextFrame.TextRange.Font
                                                         oColorFormat = oFont.Color
-                                                        Dim CsColor As System.Drawing.Color = System.Drawing.Color.FromArgb(oColorFormat.RGB)
+                                                        Dim CsColor As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(oColorFormat.RGB)
                                                         oDocument.Paragraphs.Item(CurrentP).Range.Font.Color = RGB(CsColor.R, CsColor.G, CsColor.B)
                                                     End If
                                                 End If

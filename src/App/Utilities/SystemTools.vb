@@ -10,8 +10,8 @@ Imports System.Threading
 
 Namespace Global.App.Utilities
 Module SystemTools
-    Public StoredText As String
-    Public ExtraText As String
+    Public StoredText As String = ""
+    Public AppWordFilename As String = ""
 
     Public IsEnabled As Boolean = False
     Public IsLocked As Boolean = False

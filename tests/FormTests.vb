@@ -1,0 +1,78 @@
+Imports ppt2
+Imports Microsoft.Win32
+
+''' <summary>The start window's conclusions from the registry, and the Options dialog's checks.</summary>
+Public Class FormTests
+
+    Private Shared Sub Register(ByVal app As String, ByVal programFile As String)
+        Registry.ClassesRoot.DeleteSubKeyTree(app, False)
+        If programFile Is Nothing Then Return
+        Registry.ClassesRoot.CreateSubKey(app & "\CLSID\LocalServer32").SetValue("", "C:\PROGRA~1\OFFICE.16")
+        Registry.ClassesRoot.CreateSubKey(app & "\CurVer\LocalServer32").SetValue("", programFile)
+    End Sub
+
+    Private Shared Function Start() As FormStart
+        SystemTools.StoredText = ""
+        SystemTools.AppWordFilename = ""
+        Dim form As New FormStart
+        form.Show()
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub StartOffersExitAloneWithoutPowerPointAndContinueWithPowerPointAlone()
+        Dim office As String = GetType(Microsoft.Office.Interop.Word.Application).Assembly.Location
+        Try
+            Register("PowerPoint.Application", Nothing)
+            Register("Word.Application", Nothing)
+            Using form As FormStart = Start()
+                Assert.True(form.btnExit.Visible)
+                Assert.False(form.btnContinue.Visible)
+                Assert.False(SystemTools.IsEnabled Or SystemTools.IsLocked)
+                Assert.Equal("PowerPoint not Installed", form.lblPptInfo.Text)
+            End Using
+
+            Register("PowerPoint.Application", office)
+            Using form As FormStart = Start()
+                Assert.True(form.btnContinue.Visible And form.btnExit.Visible)
+                Assert.True(SystemTools.IsEnabled)
+                Assert.False(SystemTools.IsLocked)
+                Assert.Equal(Path.GetFileName(office), SystemTools.StoredText)
+                Assert.StartsWith("PowerPoint Installed: 16", form.lblPptInfo.Text)
+            End Using
+        Finally
+            Register("PowerPoint.Application", Nothing)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OptionsRefuseABadSizeSaveOnApplyKeepThemOnCancelAndRecommendTheLayoutsSize()
+        RemoveIni()
+        SystemTools.PptSettings = New ClassPptSet
+        SystemTools.PptSettings.ReadSettings()
+        Dim firstRun As String = File.ReadAllText(IniPath)
+        Using options As New FormOption
+            options.Show()
+            Assert.Equal("1024", options.txtPicWidth.Text)
+            options.txtPicWidth.Text = "700"
+            options.btnApply.PerformClick()
+            Assert.NotEqual("", options.ErrorProvider.GetError(options.txtPicWidth))
+            Assert.Equal(firstRun, File.ReadAllText(IniPath))
+
+            options.comPicCombinSet.SelectedIndex = 4
+            options.btnCommend.PerformClick()
+            options.rdWebMht.Checked = True
+            options.btnApply.PerformClick()
+            Assert.Equal("", options.ErrorProvider.GetError(options.txtPicWidth))
+            options.rdWebHtml2.Checked = True
+            options.btnCancel.PerformClick()
+        End Using
+
+        Dim read As New ClassPptSet
+        read.ReadSettings()
+        Assert.Equal({1750, 1330}, {read.PicWidth, read.PicHeight})
+        Assert.Equal(SlideExporter.PicCombinSet.FourByThree, read.Combintype)
+        Assert.Equal(SlideExporter.SaveType.Type_Mht, read.WebType)
+    End Sub
+
+End Class
