@@ -142,6 +142,12 @@ Public Class FormMain
     ''' <param name="id"></param>
     ''' <param name="iTableCount"></param>
     Private Sub ChageInfoTrans(ByVal id As Integer, ByVal iTableCount As Integer)
+        ' SlideExporter raises its status on the conversion thread: the controls are updated on
+        ' the window's own thread.
+        If Me.InvokeRequired Then
+            Me.Invoke(New SlideExporter.ChageInfoEventHandler(AddressOf ChageInfoTrans), id, iTableCount)
+            Exit Sub
+        End If
         ' The strip's progress bar keeps its default range of 0 to 100; a value outside that range
         ' throws ArgumentOutOfRangeException.
         TssProgressBar.Value = iTableCount
