@@ -170,6 +170,14 @@ Public Class ClassPptSet
 
 
     Private liWebType As SlideExporter.SaveType
+    Public Property WebType() As SlideExporter.SaveType
+        Get
+            WebType = liWebType
+        End Get
+        Set(ByVal Value As SlideExporter.SaveType)
+            liWebType = Value
+        End Set
+    End Property
 
     ''' <summary>
     ''' Starts with the values that ReadSettings falls back to, so that the first SaveSettings writes
@@ -194,14 +202,7 @@ Public Class ClassPptSet
         iPicMargin = 20
         liWebType = SlideExporter.SaveType.Type_Html
     End Sub
-    Public Property WebType() As SlideExporter.SaveType
-        Get
-            WebType = liWebType
-        End Get
-        Set(ByVal Value As SlideExporter.SaveType)
-            liWebType = Value
-        End Set
-    End Property
+
     ''' <summary>
     ''' Rewrites every key on each call. Flags are stored as "0" or "1", and font names are stored
     ''' as hex text that ReadSettings decodes. The font objects must be set before this runs,

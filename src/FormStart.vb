@@ -130,7 +130,7 @@ Public Class FormStart
                 Me.btnContinue.Visible = True
                 Me.btnExit.Visible = True
             Else
-                ' ShowDialog is modal, so this form is hidden only after FormInfo closes.
+                ' ShowDialog is modal, so this form is hidden only after FormMain closes.
                 My.Forms.FormMain.ShowDialog()
                 Me.Visible = False
             End If
@@ -284,7 +284,7 @@ Public Class FormStart
         End If
 
         My.Forms.FormMain.Show()
-        ' The form is hidden, not closed, so this form object stays alive while FormInfo is shown.
+        ' The form is hidden, not closed, so this form object stays alive while FormMain is shown.
         Me.Visible = False
 
     End Sub
