@@ -80,7 +80,7 @@ Public Class Classini
             Return ""
         End If
         Dim strTemp As String
-        strTemp = GetIniString_W(tmpStr, intTemp * 2)
+        strTemp = GetIniString_W(tmpStr, intTemp)
         Return strTemp
 
     End Function
@@ -109,7 +109,7 @@ Public Class Classini
     ''' 字节数组转为字符串
     ''' </summary>
     ''' <param name="IniData">字节数组</param>
-    ''' <param name="Lengthint">字符串长度，以字节对为计算单位</param>
+    ''' <param name="Lengthint">字符串长度，以字节为计算单位（A 函数返回的字节数）</param>
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Shadows Function GetIniString_W(ByVal IniData As Byte(), ByVal Lengthint As Integer) As String

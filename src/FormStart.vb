@@ -279,7 +279,7 @@ Public Class FormStart
         oldFileVersion = SystemTools.IsProcessRunning(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c)))
         If oldFileVersion Then
             ' This matches the on-screen request to close all PowerPoint programs: matching
-            ' processes are handed to KillProcesses before FormInfo opens.
+            ' processes are handed to KillProcesses before FormMain opens.
             SystemTools.KillProcesses(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c)))
         End If
 

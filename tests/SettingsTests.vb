@@ -14,8 +14,7 @@ Public Class SettingsTests
         Assert.Equal("chinese", ini.ReadIniValue("DOC", "language", IniPath))
         Assert.Equal("1024", ini.ReadIniValue("image", "PicWidth", IniPath))
         Assert.Equal("12", ini.ReadIniValue("font", "fontTitleSize", IniPath))
-        ' The W read copies two bytes for each character the A function returns.
-        Assert.Equal("12", ini.ReadIniValueW("font", "fontTitleSize", IniPath).TrimEnd(ChrW(0)))
+        Assert.Equal("12", ini.ReadIniValueW("font", "fontTitleSize", IniPath))
         Assert.Equal("", ini.ReadIniValue("image", "Missing", IniPath))
         Assert.Equal("", ini.ReadIniValueW("nosection", "PicWidth", IniPath))
         Assert.Equal({"[doc]", "Language=chinese", "[image]", "PicWidth=1024", "[font]", "fontTitleSize=12"},
