@@ -29,8 +29,8 @@ Public Class Classini
    ByVal filePath As String) As Boolean
         Dim i As Integer
         i = WritePrivateProfileString(SectiName, KeyName, value, filePath)
-        Return True
-        '返回值不确定，只要文件路径没错就行   
+        Return i <> 0
+        ' The API returns 0 when it cannot write the file, e.g. in a missing folder.
 
     End Function
     ''' <summary>
@@ -63,8 +63,8 @@ Public Class Classini
     Public Function WriteIniValueW(ByVal SectiName As String, ByVal KeyName As String, ByVal value As String, ByVal filePath As String) As Boolean
         Dim i As Integer
         i = WritePrivateProfileString_W(SectiName, KeyName, value, filePath)
-        Return True
-        '返回值不确定，只要文件路径没错就行   
+        Return i <> 0
+        ' The API returns 0 when it cannot write the file, e.g. in a missing folder.
     End Function
 
     Public Function ReadIniValueW(ByVal SectiName As String, ByVal KeyName As String, ByVal filePath As String) As String

@@ -230,9 +230,8 @@ Public Class FormMain
         ' The length check leaves the suggested name empty when no source has been picked.
         If txtSource.Text.Length > 3 Then
             Dim sinfo As New System.IO.FileInfo(txtSource.Text)
-            ' Only the text before the first dot is kept, so "deck.v2.pptx" becomes "deck". A name
-            ' without a dot makes IndexOf return -1, and Substring then throws.
-            filename = sinfo.Name.ToString.Substring(0, sinfo.Name.IndexOf("."))
+            ' Only the extension is dropped, so "deck.v2.pptx" becomes "deck.v2".
+            filename = System.IO.Path.GetFileNameWithoutExtension(sinfo.Name)
         End If
         SaveToDialog.FileName = filename
         Select Case comType.SelectedIndex
@@ -284,9 +283,8 @@ Public Class FormMain
             strSdir = strSdir & "\"
         End If
 
-        ' The same first-dot rule applies here: "deck.v2.pptx" gives "deck", and a name without a
-        ' dot throws.
-        strFile = sinfo.Name.ToString.Substring(0, sinfo.Name.IndexOf("."))
+        ' The same rule applies here: "deck.v2.pptx" gives "deck.v2".
+        strFile = System.IO.Path.GetFileNameWithoutExtension(sinfo.Name)
 
         fname = ""
         Select Case comType.SelectedIndex
@@ -302,7 +300,7 @@ Public Class FormMain
                 If SystemTools.PptSettings.WebType = SlideExporter.SaveType.Type_Mht Then
                     fname = strSdir + strFile & ".ppt.mht"
                 Else
-                    fname = strSdir + strFile & ".ppt.ww"
+                    fname = strSdir + strFile & ".ppt.html"
                 End If
             Case Else
                 fname = ""

@@ -199,6 +199,7 @@ Public Class SlideExporter
             ' so no status 3 follows the 5.
             srfile.Close()
             fsFile.Close()
+            oApp.Quit()
             RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(1604))
             Exit Sub
@@ -356,6 +357,7 @@ Public Class SlideExporter
             oDocument.ShowGrammaticalErrors = False
             oDocument.SaveAs(newFileName, 0)
         Catch ex As Exception '以上创建.doc文件出错
+            oWord.Quit()
             RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(1748))
             Exit Sub
@@ -882,6 +884,7 @@ Public Class SlideExporter
             oDocument.ShowGrammaticalErrors = False
             oDocument.SaveAs(newFileName, 0)
         Catch ex As Exception '以上创建.doc文件出错
+            oWord.Quit()
             RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2340))
             Exit Sub
@@ -1249,6 +1252,7 @@ Public Class SlideExporter
         Try
             oPre = oApp.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception
+            oApp.Quit()
             RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2786))
             ' This exit comes before the main Try, so the run ends with status 5 and no status 3.
@@ -1341,6 +1345,7 @@ Public Class SlideExporter
         Try
             oPre = oApp.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception
+            oApp.Quit()
             RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2976))
             Exit Sub
@@ -1661,6 +1666,7 @@ Public Class SlideExporter
         Try
             Ppt_File = oApp.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception
+            oApp.Quit()
             RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(3508))
             Exit Sub
@@ -1708,7 +1714,7 @@ Public Class SlideExporter
                     tmpStr = tmpStr & GetString(3682) & cfName & GetString(3688) & Title2 & contName & GetString(3694)
                 Next
                 '去掉最后一个分隔符
-                tmpStr = tmpStr.Substring(0, tmpStr.Length - 1)
+                If tmpStr <> "" Then tmpStr = tmpStr.Substring(0, tmpStr.Length - 1)
             End If
 
             '载入网页内容

@@ -75,4 +75,27 @@ Public Class FormTests
         Assert.Equal(SlideExporter.SaveType.Type_Mht, read.WebType)
     End Sub
 
+    <Fact>
+    Public Sub AboutKeepsItsOwnCaptionsWhereNoTranslationIsFound()
+        Using about As New AboutBox
+            about.Show()
+            Assert.Equal({"Info", "Product", "Version", "INTERNET", "TUTORIAL", "&OK", "Tutorial"},
+                         {about.Text, about.lblProduct.Text, about.lblVersion.Text, about.lblWeb.Text,
+                          about.lblTutorial.Text, about.btnOk.Text, about.LnkTutorial.Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MainWindowSuggestsADestinationBesideTheSourceForTheChosenType()
+        SystemTools.PptSettings = New ClassPptSet
+        Using main As New FormMain
+            main.Show()
+            main.txtSource.Text = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "sample.pptx")
+            main.comType.SelectedIndex = 1
+            Assert.EndsWith("\sample.ppt.doc", main.txtDest.Text)
+            main.comType.SelectedIndex = 3
+            Assert.EndsWith("\sample.ppt.html", main.txtDest.Text)
+        End Using
+    End Sub
+
 End Class
