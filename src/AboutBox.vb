@@ -11,18 +11,18 @@ Partial Public NotInheritable Class AboutBox
 
 #Region "Übersetzung"
     Private Sub SetzeUebensetzungen()
-        Me.Text = SystemTools.GetLocalizedString(SystemTools.Message, "About_gui_Title", Me.Text)
+        Me.Text = SystemTools.GetLocalizedString(SystemTools.Language, "About_gui_Title", Me.Text)
 
-        lblProduct.Text = SystemTools.GetLocalizedString(SystemTools.Message, "About_gui_ProductName", lblProduct.Text)
-        lblVersion.Text = SystemTools.GetLocalizedString(SystemTools.Message, "About_gui_Version", lblVersion.Text)
-        lblWeb.Text = SystemTools.GetLocalizedString(SystemTools.Message, "About_gui_WebSite", lblWeb.Text)
-        lblTutorial.Text = SystemTools.GetLocalizedString(SystemTools.Message, "About_gui_ClickTutorial", lblTutorial.Text)
+        lblProduct.Text = SystemTools.GetLocalizedString(SystemTools.Language, "About_gui_ProductName", lblProduct.Text)
+        lblVersion.Text = SystemTools.GetLocalizedString(SystemTools.Language, "About_gui_Version", lblVersion.Text)
+        lblWeb.Text = SystemTools.GetLocalizedString(SystemTools.Language, "About_gui_WebSite", lblWeb.Text)
+        lblTutorial.Text = SystemTools.GetLocalizedString(SystemTools.Language, "About_gui_ClickTutorial", lblTutorial.Text)
 
 
-        btnOk.Text = SystemTools.GetLocalizedString(SystemTools.Message, "About_gui_Ok", btnOk.Text)
+        btnOk.Text = SystemTools.GetLocalizedString(SystemTools.Language, "About_gui_Ok", btnOk.Text)
         ' Only the link caption is localized; the address opened on click is fixed in
         ' LnkTutorial_LinkClicked.
-        LnkTutorial.Text = SystemTools.GetLocalizedString(SystemTools.Message, "About_gui_Tutorial", "Tutorial")
+        LnkTutorial.Text = SystemTools.GetLocalizedString(SystemTools.Language, "About_gui_Tutorial", "Tutorial")
 
     End Sub
 #End Region

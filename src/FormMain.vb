@@ -15,7 +15,7 @@ Public Class FormMain
     ''' </summary>
     Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Not bnExitApp Then
-            Dim tmp As DialogResult = MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "ExitConfirmText", "确认退出程序？"), SystemTools.GetLocalizedString(SystemTools.Message, "TipTitle", "温馨提示"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
+            Dim tmp As DialogResult = MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "ExitConfirmText", "确认退出程序？"), SystemTools.GetLocalizedString(SystemTools.Language, "TipTitle", "温馨提示"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
             If tmp = Windows.Forms.DialogResult.OK Then
                 ' The flag is set before Application.Exit so that the FormClosing raised by Exit
                 ' skips this prompt instead of asking twice.
@@ -58,24 +58,24 @@ Public Class FormMain
         ' else stops the current one. It starts as "False" in SetToolTip.
         If btnOutPut.Tag = "False" Then
             If txtSource.Text.Trim = "" Then
-                MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "SelectSourceText", "请选择 PowerPoint 文件"), SystemTools.GetLocalizedString(SystemTools.Message, "ErrorTitle", "错误"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "SelectSourceText", "请选择 PowerPoint 文件"), SystemTools.GetLocalizedString(SystemTools.Language, "ErrorTitle", "错误"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
             If txtDest.Text.Trim = "" Then
-                MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "SelectDestText", "请选择保存位置"), SystemTools.GetLocalizedString(SystemTools.Message, "ErrorTitle", "错误"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "SelectDestText", "请选择保存位置"), SystemTools.GetLocalizedString(SystemTools.Language, "ErrorTitle", "错误"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
             '文件是否存在
             Dim bnExist As Boolean = False
             ' As in FormStart, the program file name is cut before its first dot, so "APP.EXE" is
             ' checked as "APP".
-            bnExist = SystemTools.IsProcessRunning(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c)))
+            bnExist = SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
             If bnExist Then
-                If MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "OverwriteText", "文件已存在确定覆盖原始文件吗？"), SystemTools.GetLocalizedString(SystemTools.Message, "WarningTitle", "警告"), MessageBoxButtons.YesNo, MessageBoxIcon.Error) <> Windows.Forms.DialogResult.Yes Then
+                If MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "OverwriteText", "文件已存在确定覆盖原始文件吗？"), SystemTools.GetLocalizedString(SystemTools.Language, "WarningTitle", "警告"), MessageBoxButtons.YesNo, MessageBoxIcon.Error) <> Windows.Forms.DialogResult.Yes Then
                     Exit Sub
                 Else
-                    If Not SystemTools.KillProcesses(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c))) Then
-                        MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "DeleteFailedText", "删除原始文件失败 - -！。请关闭其它使用过该文件的应用程序（如：安卓手机连接电脑、1TDownV1程序、...）"), SystemTools.GetLocalizedString(SystemTools.Message, "FileExistsTitle", "文件已存在"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    If Not SystemTools.KillProcesses(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c))) Then
+                        MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "DeleteFailedText", "删除原始文件失败 - -！。请关闭其它使用过该文件的应用程序（如：安卓手机连接电脑、1TDownV1程序、...）"), SystemTools.GetLocalizedString(SystemTools.Language, "FileExistsTitle", "文件已存在"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
                     End If
                 End If
@@ -87,21 +87,21 @@ Public Class FormMain
                 Case 0  '文本
                     pptPt = SystemTools.PptSettings.TxtType
                 Case 1  'word文档
-                    ' When IsLocked is False, the Word conversion is refused before its own file
+                    ' When IsWordInstalled is False, the Word conversion is refused before its own file
                     ' check runs.
-                    If Not SystemTools.IsLocked Then
-                        MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "WordMissingText", "ppt101 没有检测到 Microsoft Word ，该转换类型可能用不了！！！"), SystemTools.GetLocalizedString(SystemTools.Message, "TipTitle", "温馨提示"), MessageBoxButtons.OK)
+                    If Not SystemTools.IsWordInstalled Then
+                        MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "WordMissingText", "ppt101 没有检测到 Microsoft Word ，该转换类型可能用不了！！！"), SystemTools.GetLocalizedString(SystemTools.Language, "TipTitle", "温馨提示"), MessageBoxButtons.OK)
                         Exit Sub
                     End If
                     Dim bnExist2 As Boolean = False
                     ' The Word program file name is cut the same way.
                     bnExist2 = SystemTools.IsProcessRunning(SystemTools.AppWordFilename.Substring(0, SystemTools.AppWordFilename.IndexOf("."c)))
                     If bnExist2 Then
-                        If MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "OverwriteText", "文件已存在确定覆盖原始文件吗？"), SystemTools.GetLocalizedString(SystemTools.Message, "WarningTitle", "警告"), MessageBoxButtons.YesNo, MessageBoxIcon.Error) <> Windows.Forms.DialogResult.Yes Then
+                        If MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "OverwriteText", "文件已存在确定覆盖原始文件吗？"), SystemTools.GetLocalizedString(SystemTools.Language, "WarningTitle", "警告"), MessageBoxButtons.YesNo, MessageBoxIcon.Error) <> Windows.Forms.DialogResult.Yes Then
                             Exit Sub
                         Else
                             If Not SystemTools.KillProcesses(SystemTools.AppWordFilename.Substring(0, SystemTools.AppWordFilename.IndexOf("."c))) Then
-                                MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "DeleteFailedText", "删除原始文件失败 - -！。请关闭其它使用过该文件的应用程序（如：安卓手机连接电脑、1TDownV1程序、...）"), SystemTools.GetLocalizedString(SystemTools.Message, "FileExistsTitle", "文件已存在"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "DeleteFailedText", "删除原始文件失败 - -！。请关闭其它使用过该文件的应用程序（如：安卓手机连接电脑、1TDownV1程序、...）"), SystemTools.GetLocalizedString(SystemTools.Language, "FileExistsTitle", "文件已存在"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                                 Exit Sub
                             End If
                         End If
@@ -154,14 +154,14 @@ Public Class FormMain
         Dim str As String = ""
         Select Case id
             Case 0
-                str = SystemTools.GetLocalizedString(SystemTools.Message, "StatusInit", "初始化组件")
+                str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusInit", "初始化组件")
             Case 1
-                str = SystemTools.GetLocalizedString(SystemTools.Message, "StatusOpening", "打开 PowerPoint 文件和保存路径")
+                str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusOpening", "打开 PowerPoint 文件和保存路径")
             Case 2
-                str = SystemTools.GetLocalizedString(SystemTools.Message, "StatusOpened", "打开 PowerPoint 文件和保存路径 成功!")
+                str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusOpened", "打开 PowerPoint 文件和保存路径 成功!")
                 Me.btnOutPut.Enabled = True
             Case 3
-                str = SystemTools.GetLocalizedString(SystemTools.Message, "StatusDone", "文件处理完成 !")
+                str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusDone", "文件处理完成 !")
                 BtnOutPutTrans(2)
                 If SystemTools.PptSettings.OpenFile Then
                     Try
@@ -172,18 +172,18 @@ Public Class FormMain
                         openInfo.FileName = txtDest.Text  '要作为进程运行的程序的名称
                         System.Diagnostics.Process.Start(openInfo)
                     Catch ex As Exception
-                        MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "FileNotFoundText", "文件未找到 = !=！"), SystemTools.GetLocalizedString(SystemTools.Message, "FileNotFoundTitle", "找不到文件"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "FileNotFoundText", "文件未找到 = !=！"), SystemTools.GetLocalizedString(SystemTools.Language, "FileNotFoundTitle", "找不到文件"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
                 '触发复位方法
                 RemoveHandler pptPc.ChageInfo, AddressOf ChageInfoTrans
             Case 4
-                str = SystemTools.GetLocalizedString(SystemTools.Message, "StatusError", "文件处理之中遇到错误!")
+                str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusError", "文件处理之中遇到错误!")
                 BtnOutPutTrans(2)
                 '触发复位方法
                 RemoveHandler pptPc.ChageInfo, AddressOf ChageInfoTrans
             Case 5
-                str = SystemTools.GetLocalizedString(SystemTools.Message, "StatusNoSlides", "因为没有幻灯片，操作结束。！")
+                str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusNoSlides", "因为没有幻灯片，操作结束。！")
                 BtnOutPutTrans(2)
                 '触发复位方法
                 RemoveHandler pptPc.ChageInfo, AddressOf ChageInfoTrans
@@ -210,7 +210,7 @@ Public Class FormMain
     ''' </summary>
     Private Sub btnExit_Click(ByVal sender As Object, _
                               ByVal e As System.EventArgs) Handles btnExit.Click
-        Dim tmp As DialogResult = MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Message, "ExitConfirmText", "确认退出程序？"), SystemTools.GetLocalizedString(SystemTools.Message, "TipTitle", "温馨提示"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
+        Dim tmp As DialogResult = MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "ExitConfirmText", "确认退出程序？"), SystemTools.GetLocalizedString(SystemTools.Language, "TipTitle", "温馨提示"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
         If tmp = Windows.Forms.DialogResult.OK Then
             bnExitApp = True
             System.Windows.Forms.Application.Exit()
@@ -236,19 +236,19 @@ Public Class FormMain
         SaveToDialog.FileName = filename
         Select Case comType.SelectedIndex
             Case 0
-                SaveToDialog.Filter = SystemTools.GetLocalizedString(SystemTools.Message, "TxtFilter", "文本文件|*.txt")
-                SaveToDialog.Title = SystemTools.GetLocalizedString(SystemTools.Message, "SaveToTitle", "保存到...")
+                SaveToDialog.Filter = SystemTools.GetLocalizedString(SystemTools.Language, "TxtFilter", "文本文件|*.txt")
+                SaveToDialog.Title = SystemTools.GetLocalizedString(SystemTools.Language, "SaveToTitle", "保存到...")
                 If SaveToDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     stmp = SaveToDialog.FileName
                 End If
             Case 1
-                SaveToDialog.Filter = SystemTools.GetLocalizedString(SystemTools.Message, "DocFilter", "word文档|*.doc")
-                SaveToDialog.Title = SystemTools.GetLocalizedString(SystemTools.Message, "SaveToTitle", "保存到...")
+                SaveToDialog.Filter = SystemTools.GetLocalizedString(SystemTools.Language, "DocFilter", "word文档|*.doc")
+                SaveToDialog.Title = SystemTools.GetLocalizedString(SystemTools.Language, "SaveToTitle", "保存到...")
                 If SaveToDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     stmp = SaveToDialog.FileName
                 End If
             Case 2
-                SaveToFolder.Description = SystemTools.GetLocalizedString(SystemTools.Message, "SaveToFolderText", "保存到 ...")
+                SaveToFolder.Description = SystemTools.GetLocalizedString(SystemTools.Language, "SaveToFolderText", "保存到 ...")
                 If SaveToFolder.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     stmp = SaveToFolder.SelectedPath
                 End If
@@ -257,11 +257,11 @@ Public Class FormMain
                 ' dialog is kept.
                 Select Case SystemTools.PptSettings.WebType
                     Case SlideExporter.SaveType.Type_Html, SlideExporter.SaveType.Type_Html2
-                        SaveToDialog.Filter = SystemTools.GetLocalizedString(SystemTools.Message, "HtmlFilter", "网页文档|*.html|网页文档|*.htm")
+                        SaveToDialog.Filter = SystemTools.GetLocalizedString(SystemTools.Language, "HtmlFilter", "网页文档|*.html|网页文档|*.htm")
                     Case SlideExporter.SaveType.Type_Mht
-                        SaveToDialog.Filter = SystemTools.GetLocalizedString(SystemTools.Message, "MhtFilter", "单个网页文档|*.mht")
+                        SaveToDialog.Filter = SystemTools.GetLocalizedString(SystemTools.Language, "MhtFilter", "单个网页文档|*.mht")
                 End Select
-                SaveToDialog.Title = SystemTools.GetLocalizedString(SystemTools.Message, "SaveToTitle", "保存到...")
+                SaveToDialog.Title = SystemTools.GetLocalizedString(SystemTools.Language, "SaveToTitle", "保存到...")
                 If SaveToDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     stmp = SaveToDialog.FileName
                 End If
@@ -329,16 +329,16 @@ Public Class FormMain
 #Region "设置tooltip"
     Private Sub SetToolTip()
         'toolTips
-        ToolTip.SetToolTip(btnOutPut, SystemTools.GetLocalizedString(SystemTools.Message, "TipStart", "开始转换"))
-        ToolTip.SetToolTip(btnOption, SystemTools.GetLocalizedString(SystemTools.Message, "TipOption", "选项"))
-        ToolTip.SetToolTip(btnAbout, SystemTools.GetLocalizedString(SystemTools.Message, "TipAbout", "关于 ppt101"))
-        ToolTip.SetToolTip(btnHelp, SystemTools.GetLocalizedString(SystemTools.Message, "TipHelp", "帮助"))
-        ToolTip.SetToolTip(btnExit, SystemTools.GetLocalizedString(SystemTools.Message, "TipExit", "退出 ppt101"))
-        ToolTip.SetToolTip(btnSource, SystemTools.GetLocalizedString(SystemTools.Message, "TipSource", "选择ppt文件"))
-        ToolTip.SetToolTip(btnDest, SystemTools.GetLocalizedString(SystemTools.Message, "TipDest", "选择保存位置"))
-        ToolTip.SetToolTip(comType, SystemTools.GetLocalizedString(SystemTools.Message, "TipType", "选择转换类型"))
-        ToolTip.SetToolTip(txtSource, SystemTools.GetLocalizedString(SystemTools.Message, "TipSource", "选择ppt文件"))
-        ToolTip.SetToolTip(txtDest, SystemTools.GetLocalizedString(SystemTools.Message, "TipDest", "选择保存位置"))
+        ToolTip.SetToolTip(btnOutPut, SystemTools.GetLocalizedString(SystemTools.Language, "TipStart", "开始转换"))
+        ToolTip.SetToolTip(btnOption, SystemTools.GetLocalizedString(SystemTools.Language, "TipOption", "选项"))
+        ToolTip.SetToolTip(btnAbout, SystemTools.GetLocalizedString(SystemTools.Language, "TipAbout", "关于 ppt101"))
+        ToolTip.SetToolTip(btnHelp, SystemTools.GetLocalizedString(SystemTools.Language, "TipHelp", "帮助"))
+        ToolTip.SetToolTip(btnExit, SystemTools.GetLocalizedString(SystemTools.Language, "TipExit", "退出 ppt101"))
+        ToolTip.SetToolTip(btnSource, SystemTools.GetLocalizedString(SystemTools.Language, "TipSource", "选择ppt文件"))
+        ToolTip.SetToolTip(btnDest, SystemTools.GetLocalizedString(SystemTools.Language, "TipDest", "选择保存位置"))
+        ToolTip.SetToolTip(comType, SystemTools.GetLocalizedString(SystemTools.Language, "TipType", "选择转换类型"))
+        ToolTip.SetToolTip(txtSource, SystemTools.GetLocalizedString(SystemTools.Language, "TipSource", "选择ppt文件"))
+        ToolTip.SetToolTip(txtDest, SystemTools.GetLocalizedString(SystemTools.Language, "TipDest", "选择保存位置"))
 
         ' This sets the starting state that btnOutPut_Click reads; it must run before the user can
         ' click.
@@ -367,7 +367,7 @@ Public Class FormMain
                 txtSource.Enabled = False
                 txtDest.Enabled = False
                 TssProgressBar.Visible = True
-                ToolTip.SetToolTip(btnOutPut, SystemTools.GetLocalizedString(SystemTools.Message, "TipStop", "停止转换"))
+                ToolTip.SetToolTip(btnOutPut, SystemTools.GetLocalizedString(SystemTools.Language, "TipStop", "停止转换"))
             Case 2
                 '完成，再次回复
                 btnOutPut.Tag = "False"
@@ -383,7 +383,7 @@ Public Class FormMain
                 txtSource.Enabled = True
                 txtDest.Enabled = True
                 TssProgressBar.Visible = False
-                ToolTip.SetToolTip(btnOutPut, SystemTools.GetLocalizedString(SystemTools.Message, "TipStart", "开始转换"))
+                ToolTip.SetToolTip(btnOutPut, SystemTools.GetLocalizedString(SystemTools.Language, "TipStart", "开始转换"))
         End Select
 
     End Sub
@@ -400,7 +400,7 @@ Public Class FormMain
                                        ByVal e As System.EventArgs) Handles TssLblChangeInfo.Click
         ' Clicking does nothing unless the label shows exactly the localized OpenOutputFolder
         ' text.
-        If (TssLblChangeInfo.Text = SystemTools.GetLocalizedString(SystemTools.Message, "OpenOutputFolder", "打开输出文件夹")) Then
+        If (TssLblChangeInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "OpenOutputFolder", "打开输出文件夹")) Then
             ' The helper starts only if it exists next to the executable; otherwise the click is
             ' ignored.
             If IO.File.Exists(Application.StartupPath + "\frmopfile.exe") Then
@@ -424,17 +424,17 @@ Public Class FormMain
     ''' 设置word
     ''' </summary>
     Private Sub SetWord()
-        Me.Text = SystemTools.GetLocalizedString(SystemTools.Message, "FormTitle", "Ppt Converter 2.0")
+        Me.Text = SystemTools.GetLocalizedString(SystemTools.Language, "FormTitle", "Ppt Converter 2.0")
 
-        Me.lblSource.Text = SystemTools.GetLocalizedString(SystemTools.Message, "LabelSource", "源文件：")
-        Me.lblType.Text = SystemTools.GetLocalizedString(SystemTools.Message, "LabelType", "转换类型：")
-        Me.lblDest.Text = SystemTools.GetLocalizedString(SystemTools.Message, "LabelDest", "保存路径：")
-        Me.TssLblWelcome.Text = SystemTools.GetLocalizedString(SystemTools.Message, "Welcome", "Bluefield Utilities""")
+        Me.lblSource.Text = SystemTools.GetLocalizedString(SystemTools.Language, "LabelSource", "源文件：")
+        Me.lblType.Text = SystemTools.GetLocalizedString(SystemTools.Language, "LabelType", "转换类型：")
+        Me.lblDest.Text = SystemTools.GetLocalizedString(SystemTools.Language, "LabelDest", "保存路径：")
+        Me.TssLblWelcome.Text = SystemTools.GetLocalizedString(SystemTools.Language, "Welcome", "Bluefield Utilities""")
         '==================
-        comType.Items.Add(SystemTools.GetLocalizedString(SystemTools.Message, "TypeTxt", "txt 文本文件(*.txt)"))
-        comType.Items.Add(SystemTools.GetLocalizedString(SystemTools.Message, "TypeDoc", "doc Word文档(*.doc)"))
-        comType.Items.Add(SystemTools.GetLocalizedString(SystemTools.Message, "TypeJpg", "jpg 图片(*.jpg等格式)"))
-        comType.Items.Add(SystemTools.GetLocalizedString(SystemTools.Message, "TypeHtm", "htm 网站文件(*.html|*.mht)"))
+        comType.Items.Add(SystemTools.GetLocalizedString(SystemTools.Language, "TypeTxt", "txt 文本文件(*.txt)"))
+        comType.Items.Add(SystemTools.GetLocalizedString(SystemTools.Language, "TypeDoc", "doc Word文档(*.doc)"))
+        comType.Items.Add(SystemTools.GetLocalizedString(SystemTools.Language, "TypeJpg", "jpg 图片(*.jpg等格式)"))
+        comType.Items.Add(SystemTools.GetLocalizedString(SystemTools.Language, "TypeHtm", "htm 网站文件(*.html|*.mht)"))
 
     End Sub
 #End Region

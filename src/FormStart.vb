@@ -33,9 +33,9 @@ Public Class FormStart
         ' Reading Settings
         SystemTools.PptSettings = New ClassPptSet
         SystemTools.PptSettings.ReadSettings()
-        ' Message holds the language passed to every GetLocalizedString call, so it must be set
+        ' Language is passed to every GetLocalizedString call, so it must be set
         ' before SetupWinowLanguage and the labels below.
-        SystemTools.Message = SystemTools.PptSettings.Language
+        SystemTools.Language = SystemTools.PptSettings.Language
 
         Me.SetupWinowLanguage()
 
@@ -48,15 +48,15 @@ Public Class FormStart
         Dim pptFileVersion As Boolean = False
         Dim wordFileVersion As Boolean = False
 
-        Me.lblStartInfo.Text = SystemTools.GetLocalizedString(SystemTools.Message, "Hurtig Start til Installerede Programmer", "Quick Starting to Installed Programs")
+        Me.lblStartInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "Hurtig Start til Installerede Programmer", "Quick Starting to Installed Programs")
         ' Check for PowerPoint Installation
         GetPowerPointData()
-        ' IsEnabled was just set by GetPowerPointData, so that call must stay before this test.
-        If SystemTools.IsEnabled Then
-            Me.lblPptInfo.Text = SystemTools.GetLocalizedString(SystemTools.Message, "PowerPoint Installeret: ", "PowerPoint Installed: ") & "" & _pptVerNr
+        ' IsPptInstalled was just set by GetPowerPointData, so that call must stay before this test.
+        If SystemTools.IsPptInstalled Then
+            Me.lblPptInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "PowerPoint Installeret: ", "PowerPoint Installed: ") & "" & _pptVerNr
         Else
             Me.PicPptIcon.Image = Me.PicNoPpt.Image
-            Me.lblPptInfo.Text = SystemTools.GetLocalizedString(SystemTools.Message, "PowerPoint Ikke Installeret", "PowerPoint not Installed")
+            Me.lblPptInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "PowerPoint Ikke Installeret", "PowerPoint not Installed")
         End If
         Me.lblPptTitle.Visible = True
         Me.PicPptIcon.Visible = True
@@ -64,22 +64,22 @@ Public Class FormStart
 
         ' Check for Word Installation
         GetWordData()
-        ' IsLocked plays the same role for Word and is set by GetWordData just above.
-        If SystemTools.IsLocked Then
-            Me.lblWordInfo.Text = SystemTools.GetLocalizedString(SystemTools.Message, "Word Installeret: ", "Word Installed: ") & "" & _wordVerNr
+        ' IsWordInstalled plays the same role for Word and is set by GetWordData just above.
+        If SystemTools.IsWordInstalled Then
+            Me.lblWordInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "Word Installeret: ", "Word Installed: ") & "" & _wordVerNr
         Else
             Me.PicWordIcon.Image = Me.PicNoWord.Image
-            Me.lblWordInfo.Text = SystemTools.GetLocalizedString(SystemTools.Message, "Word Ikke Installeret", "Word not Installed")
+            Me.lblWordInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "Word Ikke Installeret", "Word not Installed")
         End If
         Me.lblWordTitle.Visible = True
         Me.PicWordIcon.Visible = True
         Me.lblWordInfo.Visible = True
 
         ' Check the PowerPoint program file
-        If SystemTools.StoredText.Length > 4 Then
+        If SystemTools.AppPptFilename.Length > 4 Then
             ' The Length > 4 test keeps out empty names; the name is cut before its first dot, so
             ' "APP.EXE" is checked as "APP".
-            pptFileVersion = SystemTools.IsProcessRunning(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c)))
+            pptFileVersion = SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
         Else
             pptFileVersion = False
         End If
@@ -92,40 +92,40 @@ Public Class FormStart
         End If
 
         ' Add Info about Template Installed or not 
-        If SystemTools.IsEnabled Then
+        If SystemTools.IsPptInstalled Then
             If Not pptFileVersion Then
-                Me.lblPptInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Message, " PowerPoint Template 'Technical' mangler.", " PowerPoint Template 'Technical' missing.")
+                Me.lblPptInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Language, " PowerPoint Template 'Technical' mangler.", " PowerPoint Template 'Technical' missing.")
             Else
-                Me.lblPptInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Message, "PowerPoint Template Installeret", "PowerPoint Template Installed")
+                Me.lblPptInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Language, "PowerPoint Template Installeret", "PowerPoint Template Installed")
             End If
         End If
 
-        If SystemTools.IsLocked Then
+        If SystemTools.IsWordInstalled Then
             If Not wordFileVersion Then
-                Me.lblWordInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Message, " Word Template 'Technical' mangler.", " Word Template 'Technical' missing.")
+                Me.lblWordInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Language, " Word Template 'Technical' mangler.", " Word Template 'Technical' missing.")
             Else
-                Me.lblWordInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Message, "Word Template Installeret", "Word Template Installed")
+                Me.lblWordInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Language, "Word Template Installeret", "Word Template Installed")
             End If
         End If
 
         ' Without PowerPoint only Exit is offered; Continue appears only on the three branches
         ' below.
-        If Not SystemTools.IsEnabled Then
-            Me.txtStartInfo.Text = SystemTools.GetLocalizedString(SystemTools.Message, "MidaBex Powerpoint kan ikke finde PowerPoint Programmet på Din Computer.", "MidaBex for Powerpoint can not find PowerPoint Program on Your Computer.")
+        If Not SystemTools.IsPptInstalled Then
+            Me.txtStartInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "MidaBex Powerpoint kan ikke finde PowerPoint Programmet på Din Computer.", "MidaBex for Powerpoint can not find PowerPoint Program on Your Computer.")
             Me.btnExit.Visible = True
         Else
             If pptFileVersion Then
-                Me.txtStartInfo.Text &= SystemTools.GetLocalizedString(SystemTools.Message, "MidaBex Powerpoint Afsnittet Er Installeret og er OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Luk alle PowerPoint Programmer og Klik på Fortsæt for at komme til Word Templates!", "MidaBex Powerpoint Sektion Are Installed and OK." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Close all PowerPoint Programs and Click Continue to Go to Word Templates!")
+                Me.txtStartInfo.Text &= SystemTools.GetLocalizedString(SystemTools.Language, "MidaBex Powerpoint Afsnittet Er Installeret og er OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Luk alle PowerPoint Programmer og Klik på Fortsæt for at komme til Word Templates!", "MidaBex Powerpoint Sektion Are Installed and OK." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Close all PowerPoint Programs and Click Continue to Go to Word Templates!")
                 Me.txtStartInfo.Visible = True
                 Me.btnContinue.Visible = True
                 Me.btnExit.Visible = True
-            ElseIf Not SystemTools.IsLocked Then
-                Me.txtStartInfo.Text &= SystemTools.GetLocalizedString(SystemTools.Message, "Filen Findes i Templates Mappen." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Værktøjet kan ikke finde Word Program på Din Computer!", "File Is in Templates Folder." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This Tool can not find Word Program on Your Computer.")
+            ElseIf Not SystemTools.IsWordInstalled Then
+                Me.txtStartInfo.Text &= SystemTools.GetLocalizedString(SystemTools.Language, "Filen Findes i Templates Mappen." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Værktøjet kan ikke finde Word Program på Din Computer!", "File Is in Templates Folder." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This Tool can not find Word Program on Your Computer.")
                 Me.txtStartInfo.Visible = True
                 Me.btnContinue.Visible = True
                 Me.btnExit.Visible = True
             ElseIf wordFileVersion Then
-                Me.txtStartInfo.Text &= SystemTools.GetLocalizedString(SystemTools.Message, "MidaBex for Powerpoint er installeret og er OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "MidaBex for Word er installerer og er OK!", "MidaBex for Powerpoint is installed and OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "MidaBex for Word is installed and OK!")
+                Me.txtStartInfo.Text &= SystemTools.GetLocalizedString(SystemTools.Language, "MidaBex for Powerpoint er installeret og er OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "MidaBex for Word er installerer og er OK!", "MidaBex for Powerpoint is installed and OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "MidaBex for Word is installed and OK!")
                 Me.txtStartInfo.Visible = True
                 Me.btnContinue.Visible = True
                 Me.btnExit.Visible = True
@@ -147,9 +147,9 @@ Public Class FormStart
     Private Sub SetupWinowLanguage()
 
         'Sets The window language for the Titlebar texts and buttons
-        Me.Text = SystemTools.GetLocalizedString(SystemTools.Message, "PowerPoint - Word Templates", "PowerPoint - Word Templates")
-        Me.btnContinue.Text = SystemTools.GetLocalizedString(SystemTools.Message, "Fortsæt", "Continue")
-        Me.btnExit.Text = SystemTools.GetLocalizedString(SystemTools.Message, "Afslut", "Exit")
+        Me.Text = SystemTools.GetLocalizedString(SystemTools.Language, "PowerPoint - Word Templates", "PowerPoint - Word Templates")
+        Me.btnContinue.Text = SystemTools.GetLocalizedString(SystemTools.Language, "Fortsæt", "Continue")
+        Me.btnExit.Text = SystemTools.GetLocalizedString(SystemTools.Language, "Afslut", "Exit")
 
     End Sub
 
@@ -199,7 +199,7 @@ Public Class FormStart
             Dim pptFilename As String = CStr(My.Computer.Registry.GetValue(RK_PPT_APP_02 & "\" & RK_CLASSES_SERVER, "", ""))
             If pptFilename = "" Then
                 ' Not Installed
-                SystemTools.IsEnabled = False
+                SystemTools.IsPptInstalled = False
                 _pptRegFilename = ""
             Else
                 ' The value must be a bare path to an existing file; a path with switches fails
@@ -208,20 +208,20 @@ Public Class FormStart
                 If pptFileInfo.Exists Then
                     ' Only the file name is kept, e.g. "APP.EXE"; the load check and
                     ' btnContinue_Click strip the extension from it.
-                    SystemTools.StoredText = pptFileInfo.Name
-                    SystemTools.IsEnabled = True
+                    SystemTools.AppPptFilename = pptFileInfo.Name
+                    SystemTools.IsPptInstalled = True
                     _pptRegFilename = pptFilename
                 Else
-                    SystemTools.StoredText = ""
-                    SystemTools.IsEnabled = False
+                    SystemTools.AppPptFilename = ""
+                    SystemTools.IsPptInstalled = False
                     _pptRegFilename = ""
                 End If
             End If
 
         Catch ex As Exception
             ' Error in Registry Data
-            SystemTools.StoredText = ""
-            SystemTools.IsEnabled = False
+            SystemTools.AppPptFilename = ""
+            SystemTools.IsPptInstalled = False
             _pptVerNr = ""
             _pptRegFilename = ""
         End Try
@@ -241,24 +241,24 @@ Public Class FormStart
             Dim worFilename As String = CStr(My.Computer.Registry.GetValue(RK_WORD_APP_02 & "\" & RK_CLASSES_SERVER, "", ""))
             If worFilename = "" Then
                 ' Not Installed
-                SystemTools.IsLocked = False
+                SystemTools.IsWordInstalled = False
                 _wordRegFilename = ""
             Else
                 Dim worFileInfo As System.IO.FileInfo = New System.IO.FileInfo(worFilename)
                 If worFileInfo.Exists Then
                     SystemTools.AppWordFilename = worFileInfo.Name
-                    SystemTools.IsLocked = True
+                    SystemTools.IsWordInstalled = True
                     _wordRegFilename = worFilename
                 Else
                     SystemTools.AppWordFilename = ""
-                    SystemTools.IsLocked = False
+                    SystemTools.IsWordInstalled = False
                     _wordRegFilename = ""
                 End If
             End If
 
         Catch ex As Exception
             ' Error in Registry Data
-            SystemTools.IsLocked = False
+            SystemTools.IsWordInstalled = False
             _wordVerNr = ""
             _wordRegFilename = ""
         End Try
@@ -274,13 +274,13 @@ Public Class FormStart
     Private Sub btnContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContinue.Click
 
         Dim oldFileVersion As Boolean = False
-        ' Continue is only shown when IsEnabled is True, and then StoredText holds the file name
+        ' Continue is only shown when IsPptInstalled is True, and then AppPptFilename holds the file name
         ' set by GetPowerPointData, so it is not empty here.
-        oldFileVersion = SystemTools.IsProcessRunning(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c)))
+        oldFileVersion = SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
         If oldFileVersion Then
             ' This matches the on-screen request to close all PowerPoint programs: matching
             ' processes are handed to KillProcesses before FormMain opens.
-            SystemTools.KillProcesses(SystemTools.StoredText.Substring(0, SystemTools.StoredText.IndexOf("."c)))
+            SystemTools.KillProcesses(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
         End If
 
         My.Forms.FormMain.Show()

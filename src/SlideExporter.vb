@@ -304,11 +304,11 @@ Public Class SlideExporter
 
 
             Dim bl As Boolean = False
-            ' The process name is the part of StoredText before GetString(1708). If that text is
+            ' The process name is the part of AppPptFilename before GetString(1708). If that text is
             ' not found, IndexOf returns -1 and Substring throws from inside this Finally block.
-            bl = IsProcessRunning(StoredText.Substring(0, StoredText.IndexOf(GetString(1708))))
+            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(1708))))
             If (bl) Then
-                KillProcesses(StoredText.Substring(0, StoredText.IndexOf(GetString(1714))))
+                KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(1714))))
             End If
 
             RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
@@ -836,9 +836,9 @@ Public Class SlideExporter
 
 
             Dim bl As Boolean = False
-            bl = IsProcessRunning(StoredText.Substring(0, StoredText.IndexOf(GetString(2300))))
+            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2300))))
             If (bl) Then
-                KillProcesses(StoredText.Substring(0, StoredText.IndexOf(GetString(2306))))
+                KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2306))))
             End If
 
             ' Raised on every path through this block, including after a status 4 or 5.
@@ -1209,9 +1209,9 @@ Public Class SlideExporter
 
 
             Dim bl As Boolean = False
-            bl = IsProcessRunning(StoredText.Substring(0, StoredText.IndexOf(GetString(2734))))
+            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2734))))
             If (bl) Then
-                KillProcesses(StoredText.Substring(0, StoredText.IndexOf(GetString(2740))))
+                KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2740))))
             End If
 
             RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
@@ -1304,9 +1304,9 @@ Public Class SlideExporter
 
 
             Dim bl As Boolean = False
-            bl = IsProcessRunning(StoredText.Substring(0, StoredText.IndexOf(GetString(2924))))
+            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2924))))
             If (bl) Then
-                KillProcesses(StoredText.Substring(0, StoredText.IndexOf(GetString(2930))))
+                KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2930))))
             End If
 
             RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
@@ -1560,9 +1560,9 @@ Public Class SlideExporter
             Threading.Thread.Sleep(100)
 
             Dim bl As Boolean = False
-            bl = IsProcessRunning(StoredText.Substring(0, StoredText.IndexOf(GetString(3374))))
+            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3374))))
             If (bl) Then
-                KillProcesses(StoredText.Substring(0, StoredText.IndexOf(GetString(3380))))
+                KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3380))))
             End If
 
             RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
@@ -1612,9 +1612,9 @@ Public Class SlideExporter
             Threading.Thread.Sleep(100)
 
             Dim bl As Boolean = False
-            bl = IsProcessRunning(StoredText.Substring(0, StoredText.IndexOf(GetString(3432))))
+            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3432))))
             If (bl) Then
-                KillProcesses(StoredText.Substring(0, StoredText.IndexOf(GetString(3438))))
+                KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3438))))
             End If
 
             RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
@@ -1748,9 +1748,9 @@ Public Class SlideExporter
 
 
             Dim bl As Boolean = False
-            bl = IsProcessRunning(StoredText.Substring(0, StoredText.IndexOf(GetString(3792))))
+            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3792))))
             If (bl) Then
-                KillProcesses(StoredText.Substring(0, StoredText.IndexOf(GetString(3798))))
+                KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3798))))
             End If
 
             '重新设置状态为:完成状态

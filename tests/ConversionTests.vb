@@ -6,7 +6,7 @@ Public Class ConversionTests
     Private ReadOnly statuses As New List(Of String)
 
     Private Function Convert(ByVal kind As SlideExporter.SaveType, ByVal source As String, ByVal dest As String) As SlideExporter
-        SystemTools.StoredText = "Office.dll"
+        SystemTools.AppPptFilename = "Office.dll"
         If SystemTools.PptSettings Is Nothing Then SystemTools.PptSettings = New ClassPptSet
         File.Delete(dest)
         Dim exporter As New SlideExporter(source, kind, dest, SystemTools.PptSettings)

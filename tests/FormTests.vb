@@ -12,7 +12,7 @@ Public Class FormTests
     End Sub
 
     Private Shared Function Start() As FormStart
-        SystemTools.StoredText = ""
+        SystemTools.AppPptFilename = ""
         SystemTools.AppWordFilename = ""
         Dim form As New FormStart
         form.Show()
@@ -28,16 +28,16 @@ Public Class FormTests
             Using form As FormStart = Start()
                 Assert.True(form.btnExit.Visible)
                 Assert.False(form.btnContinue.Visible)
-                Assert.False(SystemTools.IsEnabled Or SystemTools.IsLocked)
+                Assert.False(SystemTools.IsPptInstalled Or SystemTools.IsWordInstalled)
                 Assert.Equal("PowerPoint not Installed", form.lblPptInfo.Text)
             End Using
 
             Register("PowerPoint.Application", office)
             Using form As FormStart = Start()
                 Assert.True(form.btnContinue.Visible And form.btnExit.Visible)
-                Assert.True(SystemTools.IsEnabled)
-                Assert.False(SystemTools.IsLocked)
-                Assert.Equal(Path.GetFileName(office), SystemTools.StoredText)
+                Assert.True(SystemTools.IsPptInstalled)
+                Assert.False(SystemTools.IsWordInstalled)
+                Assert.Equal(Path.GetFileName(office), SystemTools.AppPptFilename)
                 Assert.StartsWith("PowerPoint Installed: 16", form.lblPptInfo.Text)
             End Using
         Finally

@@ -10,11 +10,11 @@ Imports System.Threading
 
 Namespace Global.App.Utilities
 Module SystemTools
-    Public StoredText As String = ""
+    Public AppPptFilename As String = ""
     Public AppWordFilename As String = ""
 
-    Public IsEnabled As Boolean = False
-    Public IsLocked As Boolean = False
+    Public IsPptInstalled As Boolean = False
+    Public IsWordInstalled As Boolean = False
 
     'Ppt
     Public PptSettings As ppt2.ClassPptSet
@@ -22,7 +22,7 @@ Module SystemTools
     '---------------------------------System win32 API-----------------------
     Public Declare Function GetSystemDefaultLCID Lib "kernel32" Alias "GetSystemDefaultLCID" () As Integer
 
-    Public Message As String
+    Public Language As String
 
     Public Function ToHexString(ByVal text As String) As String
         ' Whitespace-only input returns an empty string rather than its hex form.
