@@ -153,14 +153,14 @@ Public Class FormMain
         TssProgressBar.Value = iTableCount
         Dim str As String = ""
         Select Case id
-            Case 0
+            Case SlideExporter.ChangeStatus.Status_No
                 str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusInit", "初始化组件")
-            Case 1
+            Case SlideExporter.ChangeStatus.Status_Pre
                 str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusOpening", "打开 PowerPoint 文件和保存路径")
-            Case 2
+            Case SlideExporter.ChangeStatus.Status_Doing
                 str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusOpened", "打开 PowerPoint 文件和保存路径 成功!")
                 Me.btnOutPut.Enabled = True
-            Case 3
+            Case SlideExporter.ChangeStatus.Status_Finish
                 str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusDone", "文件处理完成 !")
                 BtnOutPutTrans(2)
                 If SystemTools.PptSettings.OpenFile Then
@@ -177,12 +177,12 @@ Public Class FormMain
                 End If
                 '触发复位方法
                 RemoveHandler pptPc.ChageInfo, AddressOf ChageInfoTrans
-            Case 4
+            Case SlideExporter.ChangeStatus.Status_Stop
                 str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusError", "文件处理之中遇到错误!")
                 BtnOutPutTrans(2)
                 '触发复位方法
                 RemoveHandler pptPc.ChageInfo, AddressOf ChageInfoTrans
-            Case 5
+            Case SlideExporter.ChangeStatus.Status_Err
                 str = SystemTools.GetLocalizedString(SystemTools.Language, "StatusNoSlides", "因为没有幻灯片，操作结束。！")
                 BtnOutPutTrans(2)
                 '触发复位方法

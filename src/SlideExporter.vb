@@ -17,8 +17,8 @@ Public Class SlideExporter
     '定义状态改变事件
     Public Enum ChangeStatus
         ''' <summary>
-        ''' These values are raised as plain integers (1 to 5), not through the enum. Renumbering
-        ''' these members changes what listeners receive, with no compile error.
+        ''' Listeners receive these values as plain integers (1 to 5). Renumbering these members
+        ''' changes what they receive, with no compile error.
         ''' </summary>
         Status_No = 0 '无状态
         Status_Pre = 1 '预备状态
@@ -43,8 +43,8 @@ Public Class SlideExporter
     '定义保存类型
     Public Enum SaveType
         ''' <summary>
-        ''' GoChange_Doc compares SaveLeiXing with the literals 1, 2 and 3, so the three Type_Doc
-        ''' members must keep these numbers. Type 1 copies text only. Type 2 copies each paragraph
+        ''' ClassPptSet reads the Word style back only as 1, 2 or 3, so the three Type_Doc members
+        ''' must keep these numbers. Type 1 copies text only. Type 2 copies each paragraph
         ''' with the font of its first character. Type 3 applies the configured ClassFont settings.
         ''' </summary>
         Type_Txt = 0
@@ -172,7 +172,7 @@ Public Class SlideExporter
         Dim fsFile As FileStream
         Dim srfile As StreamWriter
 
-        RaiseEvent ChageInfo(1, 0) '设置状态为:预备状态
+        RaiseEvent ChageInfo(ChangeStatus.Status_Pre, 0) '设置状态为:预备状态
         Try '错误处理
             ' FileMode.Create replaces any existing file with the same name.
             fsFile = New FileStream(newFileName, FileMode.Create, FileAccess.Write)
@@ -180,7 +180,7 @@ Public Class SlideExporter
         Catch ex As Exception '打开或新建Txt文件失败，停止继续
             If srfile IsNot Nothing Then srfile.Close()
             If fsFile IsNot Nothing Then fsFile.Close()
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(1560))
             Exit Sub
         End Try
@@ -200,7 +200,7 @@ Public Class SlideExporter
             srfile.Close()
             fsFile.Close()
             oApp.Quit()
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(1604))
             Exit Sub
         End Try
@@ -221,7 +221,7 @@ Public Class SlideExporter
                     ' The Exit Sub below still runs the Finally block. That block closes
                     ' PowerPoint and raises status 3 with progress 100, so listeners receive 4
                     ' followed by 3.
-                    RaiseEvent ChageInfo(4, Progress) '重新设置状态为:停止状态
+                    RaiseEvent ChageInfo(ChangeStatus.Status_Stop, Progress) '重新设置状态为:停止状态
 
                     srfile.Close()
                     fsFile.Close()
@@ -276,7 +276,7 @@ Public Class SlideExporter
 
                 ' Integer percentage, truncated. Example: slide 3 of 8 gives 300 \ 8 = 37.
                 Progress = (PageIndex * 100) \ PageCount
-                RaiseEvent ChageInfo(2, Progress) '重新设置进度
+                RaiseEvent ChageInfo(ChangeStatus.Status_Doing, Progress) '重新设置进度
 
             Next
 
@@ -284,7 +284,7 @@ Public Class SlideExporter
         Catch ex As Exception '转换时出现错误，停止继续
             ' The Finally block runs after this, so listeners get status 5 and then 3 with
             ' progress 100.
-            RaiseEvent ChageInfo(5, Progress) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, Progress) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(1664))
             Exit Sub
         Finally
@@ -311,7 +311,7 @@ Public Class SlideExporter
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(1714))))
             End If
 
-            RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Finish, 100) '重新设置状态为:完成状态
         End Try
 
     End Sub
@@ -331,7 +331,7 @@ Public Class SlideExporter
         Dim oWord As Word.Application
         Dim oDocument As Word.Document
 
-        RaiseEvent ChageInfo(1, 0)
+        RaiseEvent ChageInfo(ChangeStatus.Status_Pre, 0)
 
 
         Dim CurrentP, MaxRow, MaxCol, ShapeIndex, PageIndex, MaxPage, Progress As Integer
@@ -358,7 +358,7 @@ Public Class SlideExporter
             oDocument.SaveAs(newFileName, 0)
         Catch ex As Exception '以上创建.doc文件出错
             oWord.Quit()
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(1748))
             Exit Sub
         End Try
@@ -369,7 +369,7 @@ Public Class SlideExporter
         Try
             tSlides = tPPT.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception '打开原文件失败，停止继续
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(1792))
 
             ' The empty document is saved and closed, so the output file remains without content.
@@ -398,7 +398,7 @@ Public Class SlideExporter
                 ' file, skips Word and PowerPoint because they are Nothing, and raises status 3
                 ' after this 4.
                 If isStopChange Then '停止转换处理
-                    RaiseEvent ChageInfo(4, Progress) '重新设置状态为:停止状态
+                    RaiseEvent ChageInfo(ChangeStatus.Status_Stop, Progress) '重新设置状态为:停止状态
 
                     '删除临时文件
                     If (System.IO.File.Exists(sFileName)) Then
@@ -460,7 +460,7 @@ Public Class SlideExporter
                                 Catch ex As Exception '添加图片出错
                                     ' The error status is raised with progress 0, not with the
                                     ' progress reached.
-                                    RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                    RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                     WriteLog(ex.Message, GetString(1832) & PageIndex & GetString(1842) & ShapeIndex & GetString(1854))
 
                                     oDocument.Save()
@@ -484,15 +484,13 @@ Public Class SlideExporter
                                 If tShape.HasTextFrame = Office.MsoTriState.msoTrue Then
                                     If (tShape.TextFrame.HasText = Office.MsoTriState.msoTrue) Then
                                         Try
-                                            ' These literals match SaveType.Type_Doc_Wordonly,
-                                            ' Type_Doc_PptType and Type_Doc_Custom.
                                             Select Case Me.SaveLeiXing
-                                                Case 1 '读取文本
+                                                Case SaveType.Type_Doc_Wordonly '读取文本
                                                     oParagraph3 = oDocument.Paragraphs.Add
                                                     CurrentP = oDocument.Paragraphs.Count
                                                     oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
 
-                                                Case 2
+                                                Case SaveType.Type_Doc_PptType
                                                     '读取文本
                                                     If tShape.TextFrame.TextRange.Paragraphs().Count > 0 Then
                                                         ' MaxRow is reused here as the paragraph index. Each
@@ -513,7 +511,7 @@ Public Class SlideExporter
                                                         Next
                                                     End If
 
-                                                Case 3 '设置文本格式
+                                                Case SaveType.Type_Doc_Custom '设置文本格式
                                                     oParagraph3 = oDocument.Paragraphs.Add
                                                     CurrentP = oDocument.Paragraphs.Count
                                                     oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
@@ -541,7 +539,7 @@ Public Class SlideExporter
                                             End Select
 
                                         Catch ex As Exception '添加文字出错
-                                            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                             WriteLog(ex.Message, GetString(1910) & PageIndex & GetString(1920) & ShapeIndex & GetString(1932))
 
                                             oDocument.Save()
@@ -575,7 +573,7 @@ Public Class SlideExporter
                                     CurrentP = oDocument.Paragraphs.Count
                                     tPaste = oDocument.Paragraphs.Item(CurrentP).Range.InlineShapes.AddPicture(sFileName, False, True)
                                 Catch ex As Exception '添加图片出错
-                                    RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                    RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                     WriteLog(ex.Message, GetString(1980) & PageIndex & GetString(1990) & ShapeIndex & GetString(2002))
 
                                     oDocument.Save()
@@ -617,7 +615,7 @@ Public Class SlideExporter
                                     Next
                                 Next
                             Catch ex As Exception '添加表格异常
-                                RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                 WriteLog(ex.Message, GetString(2058) & PageIndex & GetString(2068) & ShapeIndex & GetString(2080))
 
                                 oDocument.Save()
@@ -639,12 +637,12 @@ Public Class SlideExporter
                                 If tShape.TextFrame.HasText = Office.MsoTriState.msoTrue Then
                                     Try
                                         Select Case Me.SaveLeiXing
-                                            Case 1 '读取文本
+                                            Case SaveType.Type_Doc_Wordonly '读取文本
                                                 oParagraph3 = oDocument.Paragraphs.Add
                                                 CurrentP = oDocument.Paragraphs.Count
                                                 oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
 
-                                            Case 2
+                                            Case SaveType.Type_Doc_PptType
                                                 '读取文本
                                                 If tShape.TextFrame.TextRange.Paragraphs().Count > 0 Then
                                                     For MaxRow = 1 To tShape.TextFrame.TextRange.Paragraphs().Count
@@ -661,7 +659,7 @@ Public Class SlideExporter
                                                     Next
                                                 End If
 
-                                            Case 3 '设置文本格式
+                                            Case SaveType.Type_Doc_Custom '设置文本格式
                                                 oParagraph3 = oDocument.Paragraphs.Add
                                                 CurrentP = oDocument.Paragraphs.Count
                                                 oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
@@ -704,7 +702,7 @@ Public Class SlideExporter
                                         End Select
 
                                     Catch ex As Exception '添加文字出错
-                                        RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                        RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                         WriteLog(ex.Message, GetString(2118) & PageIndex & GetString(2128) & ShapeIndex & GetString(2140))
 
                                         oDocument.Save()
@@ -728,13 +726,13 @@ Public Class SlideExporter
                                 If (tShape.TextFrame.HasText = Office.MsoTriState.msoTrue) Then
                                     Try
                                         Select Case Me.SaveLeiXing
-                                            Case 1 '读取文本
+                                            Case SaveType.Type_Doc_Wordonly '读取文本
                                                 oParagraph3 = oDocument.Paragraphs.Add
                                                 CurrentP = oDocument.Paragraphs.Count
                                                 oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
 
 
-                                            Case 2
+                                            Case SaveType.Type_Doc_PptType
                                                 '读取文本
                                                 If tShape.TextFrame.TextRange.Paragraphs().Count > 0 Then
                                                     For MaxRow = 1 To tShape.TextFrame.TextRange.Paragraphs().Count
@@ -751,7 +749,7 @@ Public Class SlideExporter
                                                 End If
 
 
-                                            Case 3
+                                            Case SaveType.Type_Doc_Custom
                                                 oParagraph3 = oDocument.Paragraphs.Add
                                                 CurrentP = oDocument.Paragraphs.Count
                                                 oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
@@ -774,7 +772,7 @@ Public Class SlideExporter
 
 
                                     Catch ex As Exception '添加文字出错
-                                        RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                        RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                         WriteLog(ex.Message, GetString(2188) & PageIndex & GetString(2198) & ShapeIndex & GetString(2210))
 
                                         oDocument.Save()
@@ -799,12 +797,12 @@ Public Class SlideExporter
                 ' Integer percentage of slides done, truncated. Example: slide 2 of 3 gives 200 \
                 ' 3 = 66.
                 Progress = (PageIndex * 100) \ MaxPage
-                RaiseEvent ChageInfo(2, Progress) '重新设置进度
+                RaiseEvent ChageInfo(ChangeStatus.Status_Doing, Progress) '重新设置进度
 
             Next PageIndex
 
         Catch ex As Exception '转换错误，停止继续
-            RaiseEvent ChageInfo(5, Progress) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, Progress) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2256))
             Exit Sub
 
@@ -842,7 +840,7 @@ Public Class SlideExporter
             End If
 
             ' Raised on every path through this block, including after a status 4 or 5.
-            RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Finish, 100) '重新设置状态为:完成状态
         End Try
     End Sub
 
@@ -862,7 +860,7 @@ Public Class SlideExporter
         Dim oWord As Word.Application
         Dim oDocument As Word.Document
 
-        RaiseEvent ChageInfo(1, 0)
+        RaiseEvent ChageInfo(ChangeStatus.Status_Pre, 0)
 
 
         Dim CurrentP, MaxRow, MaxCol, ShapeIndex, PageIndex, MaxPage, Progress As Integer
@@ -885,7 +883,7 @@ Public Class SlideExporter
             oDocument.SaveAs(newFileName, 0)
         Catch ex As Exception '以上创建.doc文件出错
             oWord.Quit()
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2340))
             Exit Sub
         End Try
@@ -896,7 +894,7 @@ Public Class SlideExporter
         Try
             tSlides = tPPT.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception '打开原文件失败，停止继续
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2384))
 
             oDocument.Save()
@@ -919,7 +917,7 @@ Public Class SlideExporter
             For PageIndex = 1 To MaxPage
 
                 If isStopChange Then '停止转换处理
-                    RaiseEvent ChageInfo(4, Progress) '重新设置状态为:停止状态
+                    RaiseEvent ChageInfo(ChangeStatus.Status_Stop, Progress) '重新设置状态为:停止状态
 
                     '删除临时文件
                     If (System.IO.File.Exists(sFileName)) Then
@@ -966,7 +964,7 @@ Public Class SlideExporter
                             CurrentP = oDocument.Paragraphs.Count
                             tPaste = oDocument.Paragraphs.Item(CurrentP).Range.InlineShapes.AddPicture(sFileName, False, True)
                         Catch ex As Exception '添加图片出错
-                            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                             WriteLog(ex.Message, GetString(2424) & PageIndex & GetString(2434) & ShapeIndex & GetString(2446))
 
                             oDocument.Save()
@@ -988,12 +986,12 @@ Public Class SlideExporter
                             If (tShape.TextFrame.HasText = Office.MsoTriState.msoTrue) Then
                                 Try
                                     Select Case Me.SaveLeiXing
-                                        Case 1 '读取文本
+                                        Case SaveType.Type_Doc_Wordonly '读取文本
                                             oParagraph3 = oDocument.Paragraphs.Add
                                             CurrentP = oDocument.Paragraphs.Count
                                             oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
 
-                                        Case 2
+                                        Case SaveType.Type_Doc_PptType
                                             '读取文本
                                             If tShape.TextFrame.TextRange.Paragraphs().Count > 0 Then
                                                 For MaxRow = 1 To tShape.TextFrame.TextRange.Paragraphs().Count
@@ -1007,7 +1005,7 @@ Public Class SlideExporter
                                                 Next
                                             End If
 
-                                        Case 3 '设置文本格式
+                                        Case SaveType.Type_Doc_Custom '设置文本格式
                                             oParagraph3 = oDocument.Paragraphs.Add
                                             CurrentP = oDocument.Paragraphs.Count
                                             oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
@@ -1037,7 +1035,7 @@ Public Class SlideExporter
                                     End Select
 
                                 Catch ex As Exception '添加文字出错
-                                    RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                    RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                     WriteLog(ex.Message, GetString(2502) & PageIndex & GetString(2512) & ShapeIndex & GetString(2524))
 
                                     oDocument.Save()
@@ -1059,12 +1057,12 @@ Public Class SlideExporter
                             If (tShape.TextFrame.HasText = Office.MsoTriState.msoTrue) Then
                                 Try
                                     Select Case Me.SaveLeiXing
-                                        Case 1 '读取文本
+                                        Case SaveType.Type_Doc_Wordonly '读取文本
                                             oParagraph3 = oDocument.Paragraphs.Add
                                             CurrentP = oDocument.Paragraphs.Count
                                             oDocument.Paragraphs.Item(CurrentP).Range.Text = tShape.TextFrame.TextRange.Text
 
-                                        Case 2
+                                        Case SaveType.Type_Doc_PptType
                                             '读取文本
                                             If tShape.TextFrame.TextRange.Paragraphs().Count > 0 Then
                                                 For MaxRow = 1 To tShape.TextFrame.TextRange.Paragraphs().Count
@@ -1079,7 +1077,7 @@ Public Class SlideExporter
                                                 Next
                                             End If
 
-                                        Case 3 '设置文本格式
+                                        Case SaveType.Type_Doc_Custom '设置文本格式
                                             If tShape.TextFrame.TextRange.Paragraphs().Count > 0 Then
                                                 Dim szCha As String = ""
                                                 For MaxRow = 1 To tShape.TextFrame.TextRange.Paragraphs().Count
@@ -1117,7 +1115,7 @@ Public Class SlideExporter
                                     End Select
 
                                 Catch ex As Exception '添加文字出错
-                                    RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                    RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                     WriteLog(ex.Message, GetString(2572) & PageIndex & GetString(2582) & ShapeIndex & GetString(2594))
 
                                     oDocument.Save()
@@ -1159,7 +1157,7 @@ Public Class SlideExporter
                                     Next
                                 Next
                             Catch ex As Exception  '添加表格异常
-                                RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                                RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                                 WriteLog(ex.Message, GetString(2630) & PageIndex & GetString(2640) & ShapeIndex & GetString(2652))
 
                                 oDocument.Save()
@@ -1177,12 +1175,12 @@ Public Class SlideExporter
                 Next
 
                 Progress = (PageIndex * 100) \ MaxPage
-                RaiseEvent ChageInfo(2, Progress) '重新设置进度
+                RaiseEvent ChageInfo(ChangeStatus.Status_Doing, Progress) '重新设置进度
 
             Next PageIndex
 
         Catch ex As Exception '转换错误，停止继续
-            RaiseEvent ChageInfo(5, Progress) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, Progress) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2690))
             Exit Sub
 
@@ -1214,7 +1212,7 @@ Public Class SlideExporter
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2740))))
             End If
 
-            RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Finish, 100) '重新设置状态为:完成状态
         End Try
 
     End Sub
@@ -1234,7 +1232,7 @@ Public Class SlideExporter
         Dim myTitle As String
         Dim PageNum As String
 
-        RaiseEvent ChageInfo(1, 0)
+        RaiseEvent ChageInfo(ChangeStatus.Status_Pre, 0)
         Try '创建新目录
             ' A failure here is logged and reported as status 5, but the method carries on and
             ' tries to open the presentation.
@@ -1242,7 +1240,7 @@ Public Class SlideExporter
                 System.IO.Directory.CreateDirectory(newFileName)
             End If
         Catch ex As Exception
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2746))
         End Try
 
@@ -1253,7 +1251,7 @@ Public Class SlideExporter
             oPre = oApp.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception
             oApp.Quit()
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2786))
             ' This exit comes before the main Try, so the run ends with status 5 and no status 3.
             Exit Sub
@@ -1272,7 +1270,7 @@ Public Class SlideExporter
             For PageIndex = 1 To PageCount
 
                 If isStopChange Then '停止转换处理
-                    RaiseEvent ChageInfo(4, Progress) '重新设置状态为:停止状态
+                    RaiseEvent ChageInfo(ChangeStatus.Status_Stop, Progress) '重新设置状态为:停止状态
                     ' The Exit Sub runs the Finally block, which closes PowerPoint and raises
                     ' status 3.
                     Exit Sub
@@ -1285,11 +1283,11 @@ Public Class SlideExporter
                 oSlides.Item(PageIndex).Export(newFileName & GetString(2852) & myTitle & PageNum & GetString(2858), GetString(2870))
 
                 Progress = (PageIndex * 100) \ PageCount
-                RaiseEvent ChageInfo(2, Progress) '重新设置进度
+                RaiseEvent ChageInfo(ChangeStatus.Status_Doing, Progress) '重新设置进度
             Next
 
         Catch ex As Exception '转换错误，停止继续
-            RaiseEvent ChageInfo(5, Progress) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, Progress) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2880))
             Exit Sub
 
@@ -1309,7 +1307,7 @@ Public Class SlideExporter
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2930))))
             End If
 
-            RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Finish, 100) '重新设置状态为:完成状态
         End Try
     End Sub
 
@@ -1328,13 +1326,13 @@ Public Class SlideExporter
         Dim PicCombinFile As String
         Dim curPicCombin As Integer
 
-        RaiseEvent ChageInfo(1, 0)
+        RaiseEvent ChageInfo(ChangeStatus.Status_Pre, 0)
         Try '创建新目录
             If Not System.IO.Directory.Exists(newFileName) Then
                 System.IO.Directory.CreateDirectory(newFileName)
             End If
         Catch ex As Exception
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2936))
             Exit Sub
         End Try
@@ -1346,7 +1344,7 @@ Public Class SlideExporter
             oPre = oApp.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception
             oApp.Quit()
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2976))
             Exit Sub
         End Try
@@ -1382,7 +1380,7 @@ Public Class SlideExporter
             Case PicCombinSet.FourByThree
                 picXCount = 4 : picYCount = 3
             Case Else
-                RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                 WriteLog(GetString(3022), GetString(3036))
                 Exit Sub
         End Select
@@ -1432,7 +1430,7 @@ Public Class SlideExporter
                     bPoint.X = PicSpaceY
                     For MaxX As Integer = 1 To picXCount
                         If isStopChange Then  '停止转换处理
-                            RaiseEvent ChageInfo(4, curPicCombin) '重新设置状态为:停止状态
+                            RaiseEvent ChageInfo(ChangeStatus.Status_Stop, curPicCombin) '重新设置状态为:停止状态
 
                             ' Stopping saves the partly filled sheet before leaving. The Finally
                             ' block still closes PowerPoint and then raises status 3.
@@ -1458,7 +1456,7 @@ Public Class SlideExporter
                             End If
                             oSlides.Item(x_Index).Export(tmpPicFileName, GetString(3138))
                         Catch ex As Exception
-                            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                             WriteLog(ex.Message, GetString(3148))
                             bmg.Dispose()
                             myBitmap.Save(PicCombinFile, System.Drawing.Imaging.ImageFormat.Jpeg)
@@ -1484,7 +1482,7 @@ Public Class SlideExporter
                             System.IO.File.Delete(tmpPicFileName)
                             bPoint.X = bPoint.X + eachPicWidth + Me.PicSpaceX
                         Catch ex As Exception
-                            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+                            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
                             WriteLog(ex.Message, GetString(3204))
                             bmg.Dispose()
                             myBitmap.Save(PicCombinFile, System.Drawing.Imaging.ImageFormat.Jpeg)
@@ -1531,7 +1529,7 @@ Public Class SlideExporter
 
                         ' Progress counts slides placed so far, not sheets finished.
                         curPicCombin = (x_Index * 100) \ PageCount
-                        RaiseEvent ChageInfo(2, curPicCombin) '重新设置进度
+                        RaiseEvent ChageInfo(ChangeStatus.Status_Doing, curPicCombin) '重新设置进度
                     Next
 
                     If IsBreak Then
@@ -1547,7 +1545,7 @@ Public Class SlideExporter
             Next MaxSheet
 
         Catch ex As Exception '转换错误，停止继续
-            RaiseEvent ChageInfo(5, curPicCombin) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, curPicCombin) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(3316))
             Exit Sub
 
@@ -1565,7 +1563,7 @@ Public Class SlideExporter
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3380))))
             End If
 
-            RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Finish, 100) '重新设置状态为:完成状态
         End Try
 
     End Sub
@@ -1578,7 +1576,7 @@ Public Class SlideExporter
         ' Starts as Nothing so the Finally block can tell whether Open succeeded.
         Dim oPre As PowerPoint.Presentation = Nothing
 
-        RaiseEvent ChageInfo(1, 0)
+        RaiseEvent ChageInfo(ChangeStatus.Status_Pre, 0)
         oApp = New PowerPoint.Application()
 
 
@@ -1598,7 +1596,7 @@ Public Class SlideExporter
             End Select
 
         Catch ex As Exception
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(3386))
             Exit Sub
         Finally
@@ -1617,7 +1615,7 @@ Public Class SlideExporter
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3438))))
             End If
 
-            RaiseEvent ChageInfo(3, 100) '重新设置状态为:完成状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Finish, 100) '重新设置状态为:完成状态
         End Try
 
     End Sub
@@ -1628,7 +1626,7 @@ Public Class SlideExporter
     '       上主题目，左边列标题，右边列每页内容    
     Private Sub GoChange_Html2()
 
-        RaiseEvent ChageInfo(1, 0)
+        RaiseEvent ChageInfo(ChangeStatus.Status_Pre, 0)
         Dim fo As FileInfo
         Dim tmpFilePath As String
         Dim cPath As String, cfName As String
@@ -1653,7 +1651,7 @@ Public Class SlideExporter
                 System.IO.Directory.CreateDirectory(cPath)
             End If
         Catch ex As Exception
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             ' A failure is logged and reported as status 5, but the method carries on.
             WriteLog(ex.Message, GetString(3468))
         End Try
@@ -1667,7 +1665,7 @@ Public Class SlideExporter
             Ppt_File = oApp.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception
             oApp.Quit()
-            RaiseEvent ChageInfo(5, 0) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(3508))
             Exit Sub
         End Try
@@ -1698,7 +1696,7 @@ Public Class SlideExporter
                 pageNum = (GetString(3554) & i).Substring((GetString(3564) & i).Length - 4, 4)
                 Slides_cnt.Item(i).Export(cPath & GetString(3574) & Title2 & pageNum & GetString(3580), GetString(3592))
                 CurNum = i * 100 \ SldCount
-                RaiseEvent ChageInfo(2, CurNum) '重新设置进度
+                RaiseEvent ChageInfo(ChangeStatus.Status_Doing, CurNum) '重新设置进度
             Next
 
             '命令框体内容
@@ -1734,7 +1732,7 @@ Public Class SlideExporter
             fsFile.Close()
 
         Catch ex As Exception '生成网页文件错误
-            RaiseEvent ChageInfo(5, CurNum) '重新设置状态为:错误状态
+            RaiseEvent ChageInfo(ChangeStatus.Status_Err, CurNum) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(3754))
             Exit Sub
         Finally '作善后处理
@@ -1754,7 +1752,7 @@ Public Class SlideExporter
             End If
 
             '重新设置状态为:完成状态
-            RaiseEvent ChageInfo(3, 100)
+            RaiseEvent ChageInfo(ChangeStatus.Status_Finish, 100)
         End Try
 
     End Sub
