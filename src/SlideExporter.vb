@@ -267,9 +267,9 @@ Public Class SlideExporter
 
                     ' Shapes whose collected text is empty or only whitespace produce no line.
                     If thistext.Trim <> "" Then
-                        ' t replaces every GetString(3894) with GetString(3900) before the line is
-                        ' written.
-                        srfile.WriteLine(t(thistext))
+                        ' ToTxtLine replaces every GetString(3894) with GetString(3900) before the
+                        ' line is written.
+                        srfile.WriteLine(ToTxtLine(thistext))
                     End If
 
                 Next
@@ -303,11 +303,9 @@ Public Class SlideExporter
             Threading.Thread.Sleep(100)
 
 
-            Dim bl As Boolean = False
-            ' The process name is the part of AppPptFilename before GetString(1708). If that text is
-            ' not found, IndexOf returns -1 and Substring throws from inside this Finally block.
-            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(1708))))
-            If (bl) Then
+            ' The process name is the part of AppPptFilename before GetString(1708). If that text
+            ' is not found, IndexOf returns -1 and Substring throws from inside this Finally block.
+            If IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(1708)))) Then
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(1714))))
             End If
 
@@ -320,12 +318,12 @@ Public Class SlideExporter
     Private Sub GoChange_Doc()
 
         '启动PPT程序
-        Dim tPPT As POWERPOINT.Application
-        Dim tSlides As POWERPOINT.Presentation
-        Dim oSlides As POWERPOINT.Slides
-        Dim tShapes As POWERPOINT.Shapes
-        Dim tShape As POWERPOINT.Shape
-        Dim tTable As POWERPOINT.Table
+        Dim tPPT As PowerPoint.Application
+        Dim tPresentation As PowerPoint.Presentation
+        Dim oSlides As PowerPoint.Slides
+        Dim tShapes As PowerPoint.Shapes
+        Dim tShape As PowerPoint.Shape
+        Dim tTable As PowerPoint.Table
 
         '启动Word程序,设置状态为:预备状态
         Dim oWord As Word.Application
@@ -367,7 +365,7 @@ Public Class SlideExporter
         tPPT = New PowerPoint.Application()
 
         Try
-            tSlides = tPPT.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
+            tPresentation = tPPT.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception '打开原文件失败，停止继续
             RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(1792))
@@ -384,7 +382,7 @@ Public Class SlideExporter
             tPPT = Nothing
             Exit Sub
         End Try
-        oSlides = tSlides.Slides
+        oSlides = tPresentation.Slides
         MaxPage = oSlides.Count
         MaxCol = 0
         MaxRow = 0
@@ -410,7 +408,7 @@ Public Class SlideExporter
                     oWord.Quit()
                     oWord = Nothing
 
-                    tSlides.Close()
+                    tPresentation.Close()
 
                     tPPT.Quit()
                     tPPT = Nothing
@@ -468,7 +466,7 @@ Public Class SlideExporter
                                     oWord.Quit()
                                     oWord = Nothing
 
-                                    tSlides.Close()
+                                    tPresentation.Close()
 
                                     tPPT.Quit()
                                     tPPT = Nothing
@@ -547,7 +545,7 @@ Public Class SlideExporter
                                             oWord.Quit()
                                             oWord = Nothing
 
-                                            tSlides.Close()
+                                            tPresentation.Close()
 
                                             tPPT.Quit()
                                             tPPT = Nothing
@@ -581,7 +579,7 @@ Public Class SlideExporter
                                     oWord.Quit()
                                     oWord = Nothing
 
-                                    tSlides.Close()
+                                    tPresentation.Close()
 
                                     tPPT.Quit()
                                     tPPT = Nothing
@@ -623,7 +621,7 @@ Public Class SlideExporter
                                 oWord.Quit()
                                 oWord = Nothing
 
-                                tSlides.Close()
+                                tPresentation.Close()
 
                                 tPPT.Quit()
                                 tPPT = Nothing
@@ -710,7 +708,7 @@ Public Class SlideExporter
                                         oWord.Quit()
                                         oWord = Nothing
 
-                                        tSlides.Close()
+                                        tPresentation.Close()
 
                                         tPPT.Quit()
                                         tPPT = Nothing
@@ -780,7 +778,7 @@ Public Class SlideExporter
                                         oWord.Quit()
                                         oWord = Nothing
 
-                                        tSlides.Close()
+                                        tPresentation.Close()
 
                                         tPPT.Quit()
                                         tPPT = Nothing
@@ -825,17 +823,15 @@ Public Class SlideExporter
 
             If Not (tPPT Is Nothing) Then
                 ' Marked as saved so Close does not prompt about the source presentation.
-                tSlides.Saved = Office.MsoTriState.msoTrue
-                tSlides.Close()
+                tPresentation.Saved = Office.MsoTriState.msoTrue
+                tPresentation.Close()
                 tPPT.Quit()
             End If
             GC.Collect()
             Threading.Thread.Sleep(100)
 
 
-            Dim bl As Boolean = False
-            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2300))))
-            If (bl) Then
+            If IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2300)))) Then
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2306))))
             End If
 
@@ -849,12 +845,12 @@ Public Class SlideExporter
     Private Sub GoChangeDoc()
 
         '启动PPT程序
-        Dim tPPT As POWERPOINT.Application
-        Dim tSlides As POWERPOINT.Presentation
-        Dim oSlides As POWERPOINT.Slides
-        Dim tShapes As POWERPOINT.Shapes
-        Dim tShape As POWERPOINT.Shape
-        Dim tTable As POWERPOINT.Table
+        Dim tPPT As PowerPoint.Application
+        Dim tPresentation As PowerPoint.Presentation
+        Dim oSlides As PowerPoint.Slides
+        Dim tShapes As PowerPoint.Shapes
+        Dim tShape As PowerPoint.Shape
+        Dim tTable As PowerPoint.Table
 
         '启动Word程序,设置状态为:预备状态
         Dim oWord As Word.Application
@@ -892,7 +888,7 @@ Public Class SlideExporter
         tPPT = New PowerPoint.Application()
 
         Try
-            tSlides = tPPT.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
+            tPresentation = tPPT.Presentations.Open(FileName, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse)
         Catch ex As Exception '打开原文件失败，停止继续
             RaiseEvent ChageInfo(ChangeStatus.Status_Err, 0) '重新设置状态为:错误状态
             WriteLog(ex.Message, GetString(2384))
@@ -906,7 +902,7 @@ Public Class SlideExporter
             tPPT = Nothing
             Exit Sub
         End Try
-        oSlides = tSlides.Slides
+        oSlides = tPresentation.Slides
         MaxPage = oSlides.Count
         MaxCol = 0
         MaxRow = 0
@@ -929,7 +925,7 @@ Public Class SlideExporter
                     oWord.Quit()
                     oWord = Nothing
 
-                    tSlides.Close()
+                    tPresentation.Close()
 
                     tPPT.Quit()
                     tPPT = Nothing
@@ -972,7 +968,7 @@ Public Class SlideExporter
                             oWord.Quit()
                             oWord = Nothing
 
-                            tSlides.Close()
+                            tPresentation.Close()
                             tPPT.Quit()
                             tPPT = Nothing
                             Exit Sub
@@ -1043,7 +1039,7 @@ Public Class SlideExporter
                                     oWord.Quit()
                                     oWord = Nothing
 
-                                    tSlides.Close()
+                                    tPresentation.Close()
                                     tPPT.Quit()
                                     tPPT = Nothing
                                     Exit Sub
@@ -1123,7 +1119,7 @@ Public Class SlideExporter
                                     oWord.Quit()
                                     oWord = Nothing
 
-                                    tSlides.Close()
+                                    tPresentation.Close()
                                     tPPT.Quit()
                                     tPPT = Nothing
                                     Exit Sub
@@ -1165,7 +1161,7 @@ Public Class SlideExporter
                                 oWord.Quit()
                                 oWord = Nothing
 
-                                tSlides.Close()
+                                tPresentation.Close()
                                 tPPT.Quit()
                                 tPPT = Nothing
                                 Exit Sub
@@ -1198,17 +1194,15 @@ Public Class SlideExporter
             End If
 
             If Not (tPPT Is Nothing) Then
-                tSlides.Saved = Office.MsoTriState.msoTrue
-                tSlides.Close()
+                tPresentation.Saved = Office.MsoTriState.msoTrue
+                tPresentation.Close()
                 tPPT.Quit()
             End If
             GC.Collect()
             Threading.Thread.Sleep(100)
 
 
-            Dim bl As Boolean = False
-            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2734))))
-            If (bl) Then
+            If IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2734)))) Then
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2740))))
             End If
 
@@ -1263,7 +1257,7 @@ Public Class SlideExporter
         fo = New System.IO.FileInfo(FileName)
         ' The title is the file name up to the first GetString(2826). A name without it makes
         ' IndexOf return -1, and Substring throws before the conversion loop.
-        myTitle = fo.Name.ToString.Substring(0, fo.Name.IndexOf(GetString(2826)))
+        myTitle = fo.Name.Substring(0, fo.Name.IndexOf(GetString(2826)))
 
         Progress = 0
         Try
@@ -1301,9 +1295,7 @@ Public Class SlideExporter
             Threading.Thread.Sleep(100)
 
 
-            Dim bl As Boolean = False
-            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2924))))
-            If (bl) Then
+            If IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2924)))) Then
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(2930))))
             End If
 
@@ -1353,7 +1345,7 @@ Public Class SlideExporter
         PageCount = oSlides.Count
 
         fo = New System.IO.FileInfo(FileName)
-        myTitle = fo.Name.ToString.Substring(0, fo.Name.IndexOf(GetString(3016)))
+        myTitle = fo.Name.Substring(0, fo.Name.IndexOf(GetString(3016)))
 
         Dim x_Index As Integer = 0
 
@@ -1407,11 +1399,11 @@ Public Class SlideExporter
         Dim IsBreak As Boolean = False
 
         Try
-            For MaxSheet As Integer = 1 To TotalSheet ' 按张
+            For SheetIndex As Integer = 1 To TotalSheet ' 按张
                 ' The sheet number is padded the same way as slide numbers. This needs
                 ' GetString(3080) and GetString(3090) to have the same length.
                 PicCombinFile = Me.newFileName & GetString(3074) & _
-                   myTitle & (GetString(3080) & MaxSheet).Substring((GetString(3090) & MaxSheet).Length - 4, 4) & GetString(3100)
+                   myTitle & (GetString(3080) & SheetIndex).Substring((GetString(3090) & SheetIndex).Length - 4, 4) & GetString(3100)
 
                 ' Each sheet gets a new bitmap, filled white below. Without the fill, the margins
                 ' and the empty cells on the last sheet would keep the bitmap's initial
@@ -1424,11 +1416,11 @@ Public Class SlideExporter
                 Dim bPoint As System.Drawing.Point
 
                 bPoint.Y = PicSpaceY
-                For MaxY As Integer = 1 To picYCount
+                For RowIndex As Integer = 1 To picYCount
                     ' Each row starts at the PicSpaceY margin. bPoint.X then moves one tile width
                     ' plus PicSpaceX for each cell.
                     bPoint.X = PicSpaceY
-                    For MaxX As Integer = 1 To picXCount
+                    For ColIndex As Integer = 1 To picXCount
                         If isStopChange Then  '停止转换处理
                             RaiseEvent ChageInfo(ChangeStatus.Status_Stop, curPicCombin) '重新设置状态为:停止状态
 
@@ -1443,7 +1435,7 @@ Public Class SlideExporter
                         ' Slide number for this cell, counted row by row and carried across
                         ' sheets. Example for a 2x2 grid: sheet 2, row 1, column 2 gives (2-1)*4 +
                         ' (1-1)*2 + 2 = 6.
-                        x_Index = (MaxSheet - 1) * i_MergePicCount + (MaxY - 1) * picXCount + MaxX
+                        x_Index = (SheetIndex - 1) * i_MergePicCount + (RowIndex - 1) * picXCount + ColIndex
 
                         Dim tmpPicFileName As String
                         tmpPicFileName = Me.newFileName & GetString(3112) & x_Index & GetString(3126)
@@ -1490,7 +1482,7 @@ Public Class SlideExporter
                             Exit Sub
                         End Try
 
-                        If (MaxY - 1) * picXCount + MaxX = i_MergePicCount Then '遇到一页结尾
+                        If (RowIndex - 1) * picXCount + ColIndex = i_MergePicCount Then '遇到一页结尾
                             If Me.isShowPageNumber Then
                                 Dim PageN As Point
                                 ' Puts the page number inside the bottom margin, near the right
@@ -1499,7 +1491,7 @@ Public Class SlideExporter
                                 ' a font size of 0, which the Font constructor rejects.
                                 PageN.X = Me.PageSizeX - Me.PicSpaceY - Me.PicSpaceY \ 4
                                 PageN.Y = Me.PageSizeY - Me.PicSpaceY + Me.PicSpaceY \ 4
-                                bmg.DrawString(MaxSheet, New System.Drawing.Font(New FontFamily(GetString(3248)), Me.PicSpaceY \ 2, FontStyle.Regular), Brushes.Black, PageN)
+                                bmg.DrawString(SheetIndex, New System.Drawing.Font(New FontFamily(GetString(3248)), Me.PicSpaceY \ 2, FontStyle.Regular), Brushes.Black, PageN)
                             End If
                             bmg.Dispose()
                             myBitmap.Save(PicCombinFile, System.Drawing.Imaging.ImageFormat.Jpeg)
@@ -1510,13 +1502,13 @@ Public Class SlideExporter
                         ' partial sheet is saved and IsBreak is set so both outer loops end. When
                         ' the last slide fills its sheet exactly, the block above saves it and the
                         ' sheet loop then ends by itself.
-                        If (x_Index = PageCount) And Not ((MaxY - 1) * picXCount + MaxX = i_MergePicCount) Then '遇到尾部
+                        If (x_Index = PageCount) And Not ((RowIndex - 1) * picXCount + ColIndex = i_MergePicCount) Then '遇到尾部
                             If Me.isShowPageNumber Then
 
                                 Dim PageN As Point
                                 PageN.X = Me.PageSizeX - Me.PicSpaceY - Me.PicSpaceY \ 4
                                 PageN.Y = Me.PageSizeY - Me.PicSpaceY + Me.PicSpaceY \ 4
-                                bmg.DrawString(MaxSheet, New System.Drawing.Font(New FontFamily(GetString(3282)), Me.PicSpaceY \ 2, FontStyle.Regular), Brushes.Black, PageN)
+                                bmg.DrawString(SheetIndex, New System.Drawing.Font(New FontFamily(GetString(3282)), Me.PicSpaceY \ 2, FontStyle.Regular), Brushes.Black, PageN)
                             End If
 
                             bmg.Dispose()
@@ -1538,11 +1530,11 @@ Public Class SlideExporter
                     ' Rows also advance by PicSpaceX, so the vertical gap between tiles equals the
                     ' horizontal one.
                     bPoint.Y = bPoint.Y + eachPicHeight + Me.PicSpaceX
-                Next MaxY
+                Next RowIndex
 
                 If IsBreak Then Exit For
 
-            Next MaxSheet
+            Next SheetIndex
 
         Catch ex As Exception '转换错误，停止继续
             RaiseEvent ChageInfo(ChangeStatus.Status_Err, curPicCombin) '重新设置状态为:错误状态
@@ -1557,9 +1549,7 @@ Public Class SlideExporter
             GC.Collect()
             Threading.Thread.Sleep(100)
 
-            Dim bl As Boolean = False
-            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3374))))
-            If (bl) Then
+            If IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3374)))) Then
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3380))))
             End If
 
@@ -1609,9 +1599,7 @@ Public Class SlideExporter
             GC.Collect()
             Threading.Thread.Sleep(100)
 
-            Dim bl As Boolean = False
-            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3432))))
-            If (bl) Then
+            If IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3432)))) Then
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3438))))
             End If
 
@@ -1639,7 +1627,7 @@ Public Class SlideExporter
 
         ' The output name must contain GetString(3456). Otherwise Substring throws here, outside
         ' any Try, before PowerPoint starts.
-        cfName = fo.Name.ToString.Substring(0, fo.Name.IndexOf(GetString(3456)))
+        cfName = fo.Name.Substring(0, fo.Name.IndexOf(GetString(3456)))
         ' cPath is a folder beside newFileName. Its name is the output file name up to
         ' GetString(3456), plus GetString(3462). The slide images are written there.
         cPath = tmpFilePath + cfName + GetString(3462)
@@ -1670,12 +1658,12 @@ Public Class SlideExporter
             Exit Sub
         End Try
 
-        Dim Slides_cnt As PowerPoint.Slides
-        Slides_cnt = Ppt_File.Slides
-        Dim SldCount As Integer = Slides_cnt.Count
+        Dim oSlides As PowerPoint.Slides
+        oSlides = Ppt_File.Slides
+        Dim SldCount As Integer = oSlides.Count
 
         Dim pptFo As New FileInfo(FileName)
-        Title2 = pptFo.Name.ToString.Substring(0, pptFo.Name.IndexOf(GetString(3548)))
+        Title2 = pptFo.Name.Substring(0, pptFo.Name.IndexOf(GetString(3548)))
 
 
         Dim frameName As String, contName As String
@@ -1694,7 +1682,7 @@ Public Class SlideExporter
                 ' Uses the same four-character padding as the single-image export. This needs
                 ' GetString(3554) and GetString(3564) to have the same length.
                 pageNum = (GetString(3554) & i).Substring((GetString(3564) & i).Length - 4, 4)
-                Slides_cnt.Item(i).Export(cPath & GetString(3574) & Title2 & pageNum & GetString(3580), GetString(3592))
+                oSlides.Item(i).Export(cPath & GetString(3574) & Title2 & pageNum & GetString(3580), GetString(3592))
                 CurNum = i * 100 \ SldCount
                 RaiseEvent ChageInfo(ChangeStatus.Status_Doing, CurNum) '重新设置进度
             Next
@@ -1745,9 +1733,7 @@ Public Class SlideExporter
             Threading.Thread.Sleep(100)
 
 
-            Dim bl As Boolean = False
-            bl = IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3792))))
-            If (bl) Then
+            If IsProcessRunning(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3792)))) Then
                 KillProcesses(AppPptFilename.Substring(0, AppPptFilename.IndexOf(GetString(3798))))
             End If
 
@@ -1780,9 +1766,8 @@ Public Class SlideExporter
     ''' Replaces every occurrence of GetString(3894) with GetString(3900). Only the text output uses
     ''' it.
     ''' </summary>
-    Private Function t(ByVal str As String) As String
-        Dim sss As String = str.Replace(GetString(3894), GetString(3900))
-        Return sss
+    Private Function ToTxtLine(ByVal str As String) As String
+        Return str.Replace(GetString(3894), GetString(3900))
     End Function
 
 End Class
