@@ -66,11 +66,9 @@ Public Class FormMain
                 Exit Sub
             End If
             '文件是否存在
-            Dim bnExist As Boolean = False
             ' As in FormStart, the program file name is cut before its first dot, so "APP.EXE" is
             ' checked as "APP".
-            bnExist = SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
-            If bnExist Then
+            If SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c))) Then
                 If MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "OverwriteText", "文件已存在确定覆盖原始文件吗？"), SystemTools.GetLocalizedString(SystemTools.Language, "WarningTitle", "警告"), MessageBoxButtons.YesNo, MessageBoxIcon.Error) <> Windows.Forms.DialogResult.Yes Then
                     Exit Sub
                 Else
@@ -87,16 +85,14 @@ Public Class FormMain
                 Case 0  '文本
                     pptPt = SystemTools.PptSettings.TxtType
                 Case 1  'word文档
-                    ' When IsWordInstalled is False, the Word conversion is refused before its own file
-                    ' check runs.
+                    ' When IsWordInstalled is False, the Word conversion is refused before its own
+                    ' file check runs.
                     If Not SystemTools.IsWordInstalled Then
                         MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "WordMissingText", "ppt101 没有检测到 Microsoft Word ，该转换类型可能用不了！！！"), SystemTools.GetLocalizedString(SystemTools.Language, "TipTitle", "温馨提示"), MessageBoxButtons.OK)
                         Exit Sub
                     End If
-                    Dim bnExist2 As Boolean = False
                     ' The Word program file name is cut the same way.
-                    bnExist2 = SystemTools.IsProcessRunning(SystemTools.AppWordFilename.Substring(0, SystemTools.AppWordFilename.IndexOf("."c)))
-                    If bnExist2 Then
+                    If SystemTools.IsProcessRunning(SystemTools.AppWordFilename.Substring(0, SystemTools.AppWordFilename.IndexOf("."c))) Then
                         If MessageBox.Show(SystemTools.GetLocalizedString(SystemTools.Language, "OverwriteText", "文件已存在确定覆盖原始文件吗？"), SystemTools.GetLocalizedString(SystemTools.Language, "WarningTitle", "警告"), MessageBoxButtons.YesNo, MessageBoxIcon.Error) <> Windows.Forms.DialogResult.Yes Then
                             Exit Sub
                         Else

@@ -320,7 +320,7 @@ Public Class FormOption
         End Select
     End Sub
 
-    Private Sub Tames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage1.Click
+    Private Sub TabPage1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage1.Click
 
     End Sub
 End Class

@@ -45,8 +45,8 @@ Public Class FormStart
         ' Check for new Version
         CheckRegVersion()
 
-        Dim pptFileVersion As Boolean = False
-        Dim wordFileVersion As Boolean = False
+        Dim pptRunning As Boolean = False
+        Dim wordRunning As Boolean = False
 
         Me.lblStartInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "Hurtig Start til Installerede Programmer", "Quick Starting to Installed Programs")
         ' Check for PowerPoint Installation
@@ -79,21 +79,21 @@ Public Class FormStart
         If SystemTools.AppPptFilename.Length > 4 Then
             ' The Length > 4 test keeps out empty names; the name is cut before its first dot, so
             ' "APP.EXE" is checked as "APP".
-            pptFileVersion = SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
+            pptRunning = SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
         Else
-            pptFileVersion = False
+            pptRunning = False
         End If
 
         ' Check the Word program file
         If SystemTools.AppWordFilename.Length > 4 Then
-            wordFileVersion = SystemTools.IsProcessRunning(SystemTools.AppWordFilename.Substring(0, SystemTools.AppWordFilename.IndexOf("."c)))
+            wordRunning = SystemTools.IsProcessRunning(SystemTools.AppWordFilename.Substring(0, SystemTools.AppWordFilename.IndexOf("."c)))
         Else
-            wordFileVersion = False
+            wordRunning = False
         End If
 
         ' Add Info about Template Installed or not 
         If SystemTools.IsPptInstalled Then
-            If Not pptFileVersion Then
+            If Not pptRunning Then
                 Me.lblPptInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Language, " PowerPoint Template 'Technical' mangler.", " PowerPoint Template 'Technical' missing.")
             Else
                 Me.lblPptInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Language, "PowerPoint Template Installeret", "PowerPoint Template Installed")
@@ -101,7 +101,7 @@ Public Class FormStart
         End If
 
         If SystemTools.IsWordInstalled Then
-            If Not wordFileVersion Then
+            If Not wordRunning Then
                 Me.lblWordInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Language, " Word Template 'Technical' mangler.", " Word Template 'Technical' missing.")
             Else
                 Me.lblWordInfo.Text &= "" & SystemTools.GetLocalizedString(SystemTools.Language, "Word Template Installeret", "Word Template Installed")
@@ -114,7 +114,7 @@ Public Class FormStart
             Me.txtStartInfo.Text = SystemTools.GetLocalizedString(SystemTools.Language, "MidaBex Powerpoint kan ikke finde PowerPoint Programmet på Din Computer.", "MidaBex for Powerpoint can not find PowerPoint Program on Your Computer.")
             Me.btnExit.Visible = True
         Else
-            If pptFileVersion Then
+            If pptRunning Then
                 Me.txtStartInfo.Text &= SystemTools.GetLocalizedString(SystemTools.Language, "MidaBex Powerpoint Afsnittet Er Installeret og er OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Luk alle PowerPoint Programmer og Klik på Fortsæt for at komme til Word Templates!", "MidaBex Powerpoint Sektion Are Installed and OK." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Close all PowerPoint Programs and Click Continue to Go to Word Templates!")
                 Me.txtStartInfo.Visible = True
                 Me.btnContinue.Visible = True
@@ -124,7 +124,7 @@ Public Class FormStart
                 Me.txtStartInfo.Visible = True
                 Me.btnContinue.Visible = True
                 Me.btnExit.Visible = True
-            ElseIf wordFileVersion Then
+            ElseIf wordRunning Then
                 Me.txtStartInfo.Text &= SystemTools.GetLocalizedString(SystemTools.Language, "MidaBex for Powerpoint er installeret og er OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "MidaBex for Word er installerer og er OK!", "MidaBex for Powerpoint is installed and OK!" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "MidaBex for Word is installed and OK!")
                 Me.txtStartInfo.Visible = True
                 Me.btnContinue.Visible = True
@@ -273,11 +273,9 @@ Public Class FormStart
 
     Private Sub btnContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContinue.Click
 
-        Dim oldFileVersion As Boolean = False
-        ' Continue is only shown when IsPptInstalled is True, and then AppPptFilename holds the file name
-        ' set by GetPowerPointData, so it is not empty here.
-        oldFileVersion = SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
-        If oldFileVersion Then
+        ' Continue is only shown when IsPptInstalled is True, and then AppPptFilename holds the file
+        ' name set by GetPowerPointData, so it is not empty here.
+        If SystemTools.IsProcessRunning(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c))) Then
             ' This matches the on-screen request to close all PowerPoint programs: matching
             ' processes are handed to KillProcesses before FormMain opens.
             SystemTools.KillProcesses(SystemTools.AppPptFilename.Substring(0, SystemTools.AppPptFilename.IndexOf("."c)))
