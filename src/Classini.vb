@@ -41,10 +41,8 @@ Public Class Classini
     ''' <param name="filePath">INI文件路径</param>
     ''' <returns></returns>
     Public Function ReadIniValue(ByVal SectiName As String, ByVal KeyName As String, ByVal filePath As String) As String
-        Dim LNGreturn As Integer
         Dim tmpStr As String
         Dim MaxIniStrLen As Integer = 255
-        LNGreturn = MaxIniStrLen
         ' The API needs a preallocated buffer. Space(255) gives 255 characters, matching nSize, so
         ' the call never writes past it. A value longer than 254 characters comes back cut short.
         tmpStr = Space(MaxIniStrLen)
@@ -68,10 +66,8 @@ Public Class Classini
     End Function
 
     Public Function ReadIniValueW(ByVal SectiName As String, ByVal KeyName As String, ByVal filePath As String) As String
-        Dim LNGreturn As Integer
         Dim tmpStr As Byte()
         Dim MaxIniStrLen As Integer = 255
-        LNGreturn = MaxIniStrLen
         ' ReDim (255) gives 256 bytes, one more than the nSize passed to the API.
         ReDim tmpStr(MaxIniStrLen)
         Dim intTemp As Integer

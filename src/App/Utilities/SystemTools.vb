@@ -83,24 +83,24 @@ Module SystemTools
     End Function
 
     Public Function IsProcessRunning(ByVal processName As String) As Boolean
-        Dim bufferList As System.Diagnostics.Process()
-        bufferList = System.Diagnostics.Process.GetProcessesByName(processName)
+        Dim processes As System.Diagnostics.Process()
+        processes = System.Diagnostics.Process.GetProcessesByName(processName)
 
-        If bufferList.Length > 0 Then Return True
+        If processes.Length > 0 Then Return True
         Return False
     End Function
 
     Public Function KillProcesses(ByVal processName As String) As Boolean
-        Dim bufferList As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcessesByName(processName)
-        If bufferList.Length > 0 Then
-            For i As Integer = 0 To bufferList.Length - 1
+        Dim processes As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcessesByName(processName)
+        If processes.Length > 0 Then
+            For i As Integer = 0 To processes.Length - 1
                 Try
-                    bufferList(i).CloseMainWindow()
+                    processes(i).CloseMainWindow()
                     ' CloseMainWindow only asks the program to close, so it gets 300 ms before
                     ' being forced.
                     Thread.Sleep(300)
-                    If bufferList(i).HasExited = False Then
-                        bufferList(i).Kill()
+                    If processes(i).HasExited = False Then
+                        processes(i).Kill()
                     End If
                 Catch ex As Exception
                     ' The first failure stops the loop and leaves any remaining processes
